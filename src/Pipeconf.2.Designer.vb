@@ -1,0 +1,54 @@
+Partial Class Pipeconf
+    Inherits DynamicsShared.UserControlBase
+
+    Public WithEvents frmthspec As System.Windows.Forms.GroupBox
+    Public WithEvents chkHeatFlux As System.Windows.Forms.CheckBox
+    Public WithEvents txtuht As System.Windows.Forms.TextBox
+    Public WithEvents txttambin As System.Windows.Forms.TextBox
+    Public WithEvents txttambout As System.Windows.Forms.TextBox
+    Public WithEvents txtqad As System.Windows.Forms.TextBox
+    Public WithEvents txtEquipMass As System.Windows.Forms.TextBox
+    Public WithEvents txtEquipCp As System.Windows.Forms.TextBox
+    Public WithEvents txtQr As System.Windows.Forms.TextBox
+    Public WithEvents cboQruom As System.Windows.Forms.ComboBox
+    Public WithEvents cboWallHTC As System.Windows.Forms.ComboBox
+    Public WithEvents txtWallHTC As System.Windows.Forms.TextBox
+    Public WithEvents txtEnvHTC As System.Windows.Forms.TextBox
+    Public WithEvents cboEnvHTC As System.Windows.Forms.ComboBox
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents lblhtopt As System.Windows.Forms.Label
+    Public WithEvents lblQr As System.Windows.Forms.Label
+    Public WithEvents Lbluht As System.Windows.Forms.Label
+    Public WithEvents Lbltambin As System.Windows.Forms.Label
+    Public WithEvents Lbltambout As System.Windows.Forms.Label
+    Public WithEvents Lblqad As System.Windows.Forms.Label
+    Public WithEvents LblEquipMass As System.Windows.Forms.Label
+    Public WithEvents LblEquipCp As System.Windows.Forms.Label
+    Public WithEvents lblWallHTC As System.Windows.Forms.Label
+    Public WithEvents lblEnvHTC As System.Windows.Forms.Label
+    Public WithEvents cbouhtuom As System.Windows.Forms.ComboBox
+    Public WithEvents cbotambinuom As System.Windows.Forms.ComboBox
+    Public WithEvents cbotamboutuom As System.Windows.Forms.ComboBox
+    Public WithEvents cboqaduom As System.Windows.Forms.ComboBox
+    Public WithEvents cbohtopt As System.Windows.Forms.ComboBox
+    Public WithEvents ChkAmbQ As System.Windows.Forms.CheckBox
+    Public WithEvents cboEquipMassUOM As System.Windows.Forms.ComboBox
+    Public WithEvents chkEHT As System.Windows.Forms.CheckBox
+    Public WithEvents cboEquipCpUOM As System.Windows.Forms.ComboBox
+    Public WithEvents Lblgvalve As System.Windows.Forms.Label
+    Public WithEvents Lblbvalve As System.Windows.Forms.Label
+    Public WithEvents Lblelbow As System.Windows.Forms.Label
+    Public WithEvents Lblstee As System.Windows.Forms.Label
+    Public WithEvents _sstabconfigure_TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents cmdInitial As System.Windows.Forms.Button
+    Public WithEvents FrmMain As System.Windows.Forms.Panel
+    Public WithEvents cmdhelp As System.Windows.Forms.Button
+    Public WithEvents sstabconfigure As System.Windows.Forms.TabControl
+    Public WithEvents _sstabconfigure_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents frmSolutionMethods As System.Windows.Forms.GroupBox
+    Public WithEvents Txtnpts As System.Windows.Forms.TextBox
+    Public WithEvents cbomomtype As System.Windows.Forms.ComboBox
+    Public WithEvents cbomomcalc As System.Windows.Forms.ComboBox
+    Public WithEvents cbohldtyp As System.Windows.Forms.ComboBox
+    Public WithEvents cbofrictyp As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,52 @@
+Partial Class Pipeconf3
+    Inherits DynamicsShared.UserControlBase
+
+    Public WithEvents chkHeatFlux As CheckBox
+    Public WithEvents txtuht As TextBox
+    Public WithEvents txtT_amb_in As TextBox
+    Public WithEvents txtT_amb_out As TextBox
+    Public WithEvents txtQ_Flux_l As TextBox
+    Public WithEvents cbouhtuom As ComboBox
+    Public WithEvents cboT_amb_inuom As ComboBox
+    Public WithEvents cboT_amb_outuom As ComboBox
+    Public WithEvents cboQ_Flux_luom As ComboBox
+    Public WithEvents cboHeatOpt As ComboBox
+    Public WithEvents ChkAmbQ As CheckBox
+    Public WithEvents cboMass_eqpUOM As ComboBox
+    Public WithEvents txtMass_eqp As TextBox
+    Public WithEvents chkEHT As CheckBox
+    Public WithEvents cboCp_eqpUOM As ComboBox
+    Public WithEvents txtCp_eqp As TextBox
+    Public WithEvents _sstabconfigure_TabPage3 As TabPage
+    Public WithEvents frmthspec As GroupBox
+    Public WithEvents cboWallHTC As ComboBox
+    Public WithEvents txtWallHTC As TextBox
+    Public WithEvents txtEnvHTC As TextBox
+    Public WithEvents cboEnvHTC As ComboBox
+    Public WithEvents Label1 As Label
+    Public WithEvents lblHeatOpt As Label
+    Public WithEvents lblQr As Label
+    Public WithEvents Lbluht As Label
+    Public WithEvents LblT_amb_in As Label
+    Public WithEvents LblT_amb_out As Label
+    Public WithEvents LblQ_Flux_l As Label
+    Public WithEvents LblMass_eqp As Label
+    Public WithEvents LblCp_eqp As Label
+    Public WithEvents lblWallHTC As Label
+    Public WithEvents lblEnvHTC As Label
+    Public WithEvents optflange As RadioButton
+    Public WithEvents optscrewed As RadioButton
+    Public WithEvents frmFitSet As GroupBox
+    Public WithEvents lblrunstat As Label
+    Public WithEvents txtMisc As TextBox
+    Public WithEvents Lblmisc As Label
+    Public WithEvents chkFitCalc As CheckBox
+    Public WithEvents txtVisA As TextBox
+    Public WithEvents chkLiqVisc As CheckBox
+    Public WithEvents txtVisB As TextBox
+    Public WithEvents LblA As Label
+    Public WithEvents LblB As Label
+    Public WithEvents frmviscosity As GroupBox
+    Public WithEvents chkVapVisc As CheckBox
+    Public WithEvents txtVapVisc As TextBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class Pipeconf3
+    Inherits DynamicsShared.UserControlBase
+
+    Public WithEvents cboVapViscUOM As System.Windows.Forms.ComboBox
+    Public WithEvents LblVapVisc As System.Windows.Forms.Label
+    Public WithEvents frmviscv As System.Windows.Forms.GroupBox
+    Public WithEvents _sstabconfigure_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents frmMisc As System.Windows.Forms.GroupBox
+    Public WithEvents _sstabconfigure_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents txtDiaPart As System.Windows.Forms.TextBox
+    Public WithEvents frmPackedBed As System.Windows.Forms.GroupBox
+    Public WithEvents cboDiaPartUOM As System.Windows.Forms.ComboBox
+    Public WithEvents txtSphericity As System.Windows.Forms.TextBox
+    Public WithEvents txtVoidage As System.Windows.Forms.TextBox
+    Public WithEvents lblDiaPart As System.Windows.Forms.Label
+    Public WithEvents lblSphericity As System.Windows.Forms.Label
+    Public WithEvents lblVoidage As System.Windows.Forms.Label
+    Public WithEvents _sstabconfigure_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents Frmsettings As System.Windows.Forms.GroupBox
+    Public WithEvents cbolengthuom As System.Windows.Forms.ComboBox
+    Public WithEvents txtLength As System.Windows.Forms.TextBox
+    Public WithEvents cbodiamuom As System.Windows.Forms.ComboBox
+    Public WithEvents txtDiam As System.Windows.Forms.TextBox
+    Public WithEvents cboangleuom As System.Windows.Forms.ComboBox
+    Public WithEvents txtangle As System.Windows.Forms.TextBox
+    Public WithEvents cboruffuom As System.Windows.Forms.ComboBox
+    Public WithEvents txtruff As System.Windows.Forms.TextBox
+    Public WithEvents cbodiamoutuom As System.Windows.Forms.ComboBox
+    Public WithEvents txtdiamout As System.Windows.Forms.TextBox
+    Public WithEvents chkdiamconst As System.Windows.Forms.CheckBox
+    Public WithEvents lbllength As System.Windows.Forms.Label
+    Public WithEvents lbldiam As System.Windows.Forms.Label
+    Public WithEvents lblangle As System.Windows.Forms.Label
+    Public WithEvents lblruff As System.Windows.Forms.Label
+    Public WithEvents Lbldiamout As System.Windows.Forms.Label
+    Public WithEvents Txtnpts As System.Windows.Forms.TextBox
+    Public WithEvents cbomomtype As System.Windows.Forms.ComboBox
+    Public WithEvents frmSolutionMethods As System.Windows.Forms.GroupBox
+    Public WithEvents cboflowtyp As System.Windows.Forms.ComboBox
+    Public WithEvents cbohldtyp As System.Windows.Forms.ComboBox
+    Public WithEvents cbofrictyp As System.Windows.Forms.ComboBox
+    Public WithEvents ChkPFReffect As System.Windows.Forms.CheckBox
+    Public WithEvents cboDiscMeth As System.Windows.Forms.ComboBox
+    Public WithEvents chkChokingCalc As System.Windows.Forms.CheckBox
+    Public WithEvents chkPackedBed As System.Windows.Forms.CheckBox
+    Public WithEvents lblfrictyp As System.Windows.Forms.Label
+    Public WithEvents Lblnpts As System.Windows.Forms.Label
+    Public WithEvents Lblmomtype As System.Windows.Forms.Label
+    Public WithEvents Lblflowtyp As System.Windows.Forms.Label
+    Public WithEvents Lblhldtyp As System.Windows.Forms.Label
+    Public WithEvents lblDiscMeth As System.Windows.Forms.Label
+    Public WithEvents lblValidPhase As System.Windows.Forms.Label
+    Public WithEvents lblcomp As System.Windows.Forms.Label
+    Public WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents FrmMain As System.Windows.Forms.Panel
+    Public WithEvents cmdInitial As System.Windows.Forms.Button
+End Class
