@@ -30,7 +30,7 @@ Partial Public Class Pipeconf
 	''' written back.
 	''' </summary>
 	Private Sub cboangleuom_Click() Handles cboangleuom.SelectedIndexChanged
-		txtangle.Text = VBUtils_class.FormatAsString(ControlContext.angle.value(DirectCast(cboangleuom, ComboBox).Text), numform)
+		txtangle.Text = VBUtils_class.FormatAsString(ControlContext.angle.value(DirectCast(cboangleuom, ComboBox).Text), Utils.numform)
 	End Sub
 	Private Sub cbocomponentlist_Click() Handles cboComponentList.SelectedIndexChanged
 		ControlContext.ComponentList.value = cboComponentList.Text
@@ -59,7 +59,7 @@ Partial Public Class Pipeconf
 	End Sub
 	Private Sub cboQruom_Click() Handles cboQruom.SelectedIndexChanged
 		' Qr is read from pipesub rather than ControlContext.
-		txtQr.Text = VBUtils_class.FormatAsString(pipesub.Qr.value(DirectCast(cboQruom, ComboBox).Text), numform)
+		txtQr.Text = VBUtils_class.FormatAsString(pipesub.Qr.value(DirectCast(cboQruom, ComboBox).Text), Utils.numform)
 	End Sub
 	Private Sub cbostee_KeyPress(ByVal eventSender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbostee.KeyPress
 		If Regex.IsMatch(e.KeyChar, "[^\u0000-\u007F]") = True Then
@@ -192,10 +192,10 @@ Partial Public Class Pipeconf
 		Update_values(Inew)
 	End Sub
 	Private Sub cbodiamoutuom_Click() Handles cbodiamoutuom.SelectedIndexChanged
-		txtdiamout.Text = VBUtils_class.FormatAsString(ControlContext.diam_out.value(DirectCast(cbodiamoutuom, ComboBox).Text), numform)
+		txtdiamout.Text = VBUtils_class.FormatAsString(ControlContext.diam_out.value(DirectCast(cbodiamoutuom, ComboBox).Text), Utils.numform)
 	End Sub
 	Private Sub cbodiamuom_Click() Handles cbodiamuom.SelectedIndexChanged
-		txtDiam.Text = VBUtils_class.FormatAsString(ControlContext.diam.value(DirectCast(cbodiamuom, ComboBox).Text), numform)
+		txtDiam.Text = VBUtils_class.FormatAsString(ControlContext.diam.value(DirectCast(cbodiamuom, ComboBox).Text), Utils.numform)
 	End Sub
 
 	''' <summary>
@@ -215,7 +215,7 @@ Partial Public Class Pipeconf
 		sstabconfigure_Click(0)
 	End Sub
 	Private Sub cbolengthuom_Click() Handles cbolengthuom.SelectedIndexChanged
-		txtLength.Text = VBUtils_class.FormatAsString(ControlContext.l.value(DirectCast(cbolengthuom, ComboBox).Text), numform)
+		txtLength.Text = VBUtils_class.FormatAsString(ControlContext.l.value(DirectCast(cbolengthuom, ComboBox).Text), Utils.numform)
 	End Sub
 	Private Sub cbomomcalc_Click() Handles cbomomcalc.SelectedIndexChanged
 		ControlContext.momcalc.value = cbomomcalc.Text

@@ -40,7 +40,7 @@ Partial Public Class Pipeconf
     ''' This is separate from the grid itself. The grid shows data only once it is bound to a
     ''' source.
     ''' </summary>
-    Private ultraDataSourcegrdQr As UltraDataSource
+    Private ultraDataSourcegrdQr As New UltraDataSource
 
 #End Region
 

@@ -161,4 +161,53 @@ Partial Public Class Pipeconf3
         Init_Form()
     End Sub
 
+    ''' <summary>
+    ''' Fills the unit and option combos from the block, then every value. bInitForm stays True
+    ''' while it fills, so the friction type is not written back.
+    ''' </summary>
+    Private Sub Init_Form()
+        bInitForm = True
+        ControlContext.DisableIncrementalUpdate()
+        ControlContext.UpdateVariables()
+
+        Utils.InitCboUOM(cbolengthuom, ControlContext.l)
+        Utils.InitCboUOM(cbodiamuom, ControlContext.diam)
+        Utils.InitCboUOM(cboangleuom, ControlContext.angle)
+        Utils.InitCboUOM(cboruffuom, ControlContext.roughness)
+        Utils.InitCboUOM(cbouhtuom, ControlContext.U)
+        Utils.InitCboUOM(cboWallHTC, ControlContext.U_wall)
+        Utils.InitCboUOM(cboEnvHTC, ControlContext.U_Env)
+        Utils.InitCboUOM(cboT_amb_inuom, ControlContext.T_amb_in)
+        Utils.InitCboUOM(cboT_amb_outuom, ControlContext.T_amb_out)
+        Utils.InitCboUOM(cboQ_Flux_luom, ControlContext.Q_Flux_l)
+        Utils.InitCboUOM(cboMass_eqpUOM, ControlContext.Mass_eqp)
+        Utils.InitCboUOM(cboCp_eqpUOM, ControlContext.Cp_eqp)
+        Utils.InitCboUOM(cboDiaPartUOM, ControlContext.dia_part)
+
+        If ControlContext.pipmeth.value = "Const-dp-dl" Then
+            ChkPFReffect.Checked = (ControlContext.pcdp(1).PFReffect.value = "Yes")
+        Else
+            Utils.InitCboUOM(cbodiamoutuom, pipesub.diam_out)
+            Utils.InitCboUOM(cboVapViscUOM, pipesub.vapvisc)
+        End If
+        chkChokingCalc.Checked = (ControlContext.ChokingCalc.value = "Yes")
+
+        Utils.compset = ControlContext.ComponentList.Components
+        Utils.InitCbo(cboComponentList, ControlContext.ComponentList)
+        Utils.InitCbo(cboValidPhases, ControlContext.ValidPhases)
+        Utils.InitCbo(cboPipMeth, ControlContext.pipmeth)
+        Utils.InitCbo(cboflowtyp, ControlContext.flowtyp)
+        Utils.InitCbo(cbomomtype, ControlContext.momtyp)
+        Utils.InitCbo(cbohldtyp, ControlContext.hldtyp)
+        Utils.InitCbo(cbofrictyp, ControlContext.Frictyp)
+        Utils.InitCbo(cboDiscMeth, ControlContext.DiscMeth)
+        Utils.InitCbo(cboHeatOpt, ControlContext.HeatOpt)
+
+        Update_values(False)
+
+        ControlContext.EnableIncrementalUpdate()
+        sstabconfigure_Click(0)
+        bInitForm = False
+    End Sub
+
 End Class
