@@ -362,7 +362,7 @@ Partial Public Class Pipeconf
                     txtVisA.Text = pipesub.viscA.value
                     txtVisB.Text = pipesub.viscB.value
                     Call Utils.InitCboUOM(cboVapViscUOM, pipesub.vapvisc)
-                    txtVapVisc.Text = VBUtils_class.FormatAsString(ControlContext.diam_out.value(cbodiamoutuom.Text), Utils.numform)
+                    txtVapVisc.Text = VBUtils_class.FormatAsString(pipesub.vapvisc.value(cboVapViscUOM.Text), Utils.numform)
                 Else
                     Call Utils.GrayOut(chkdiamconst, True)
                     txtVisA.Text = ""

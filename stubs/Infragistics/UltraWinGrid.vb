@@ -51,7 +51,6 @@ Namespace Infragistics.Win.UltraWinGrid
             AllowUserToResizeRows = False
             RowHeadersVisible = False
             EnableHeadersVisualStyles = False
-            EditMode = DataGridViewEditMode.EditOnEnter
             SelectionMode = DataGridViewSelectionMode.CellSelect
             DisplayLayout = New UltraGridLayout(Me)
             Rows = New RowsCollection()
@@ -87,6 +86,15 @@ Namespace Infragistics.Win.UltraWinGrid
             End Set
         End Property
 
+        ''' <summary>
+        ''' The binding context is made before the editor opens: made while it is open, it would end
+        ''' the edit at once.
+        ''' </summary>
+        Public Overrides Function BeginEdit(ByVal selectAll As Boolean) As Boolean
+            If BindingContext Is Nothing Then Return False
+            Return MyBase.BeginEdit(selectAll)
+        End Function
+
         Friend Function InnerRow(ByVal index As Integer) As DataGridViewRow
             Return MyBase.Rows(index)
         End Function
@@ -104,10 +112,9 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' </summary>
         Protected Overrides Sub OnCurrentCellDirtyStateChanged(ByVal e As EventArgs)
             MyBase.OnCurrentCellDirtyStateChanged(e)
-            If Not IsCurrentCellDirty OrElse CurrentCell Is Nothing Then Return
-            Dim cell As UltraGridCell = Rows(CurrentCell.RowIndex).Cells(CurrentCell.ColumnIndex)
-            If TypeOf CurrentCell Is DataGridViewComboBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
-            RaiseEvent CellChange(Me, New CellEventArgs(cell))
+            If IsCurrentCellDirty AndAlso Not TypeOf CurrentCell Is DataGridViewComboBoxCell Then
+                RaiseEvent CellChange(Me, New CellEventArgs(Rows(CurrentCell.RowIndex).Cells(CurrentCell.ColumnIndex)))
+            End If
         End Sub
 
         Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
@@ -115,12 +122,23 @@ Namespace Infragistics.Win.UltraWinGrid
             If m_listEditor IsNot Nothing Then
                 RemoveHandler m_listEditor.DropDown, AddressOf ListDropDown
                 RemoveHandler m_listEditor.DropDownClosed, AddressOf ListCloseUp
+                RemoveHandler m_listEditor.SelectedIndexChanged, AddressOf ListPick
             End If
             m_listEditor = TryCast(e.Control, ComboBox)
             If m_listEditor IsNot Nothing Then
                 AddHandler m_listEditor.DropDown, AddressOf ListDropDown
                 AddHandler m_listEditor.DropDownClosed, AddressOf ListCloseUp
+                AddHandler m_listEditor.SelectedIndexChanged, AddressOf ListPick
             End If
+        End Sub
+
+        ''' <summary>
+        ''' A pick in a drop-down list is stored at once, so the cell holds it when CellChange fires.
+        ''' </summary>
+        Private Sub ListPick(ByVal sender As Object, ByVal e As EventArgs)
+            If Not IsCurrentCellInEditMode Then Return
+            CurrentCell.Value = m_listEditor.SelectedItem
+            RaiseEvent CellChange(Me, New CellEventArgs(Rows(CurrentCell.RowIndex).Cells(CurrentCell.ColumnIndex)))
         End Sub
 
         Private Sub ListDropDown(ByVal sender As Object, ByVal e As EventArgs)

@@ -1,0 +1,108 @@
+' Part of the stand-in for the simulation host: the simulation document, plain text with one
+' line a value, fields split by |:
+'   simulation | Degrees | 0              the simulation's degrees of freedom (also Successful)
+'   block | Pipe1 | Pipe                  a block and its type; the first one is handed to the forms
+'   stream | S1 | MaterialStream | Flash1 | Pipe1   a stream, the block it leaves and enters (- for none)
+'   Pipe1.l | 100 | m | Fixed             a variable: path, value, units, spec
+'   Pipe1.pipmeth | Integrate | | | Integrate;Const-dp-dl   a selector and its choices
+'   Pipe1.ComponentList.Components | WATER;METHANE          the components of a component list
+' Lines starting with # are comments. Saving writes the same lines with the values as they are now.
+Public Class SimDocument
+
+    Public ReadOnly Property Application As New HostApplication
+    Public ReadOnly Property Flowsheet As New Flowsheet
+    ''' <summary>
+    ''' The block that the forms are handed.
+    ''' </summary>
+    Public Property Block As Block
+
+    Private ReadOnly lines As New List(Of Object)
+
+    Public Shared Function Load(ByVal path As String) As SimDocument
+        Return Parse(IO.File.ReadAllLines(path))
+    End Function
+
+    Public Shared Function Parse(ByVal text As IEnumerable(Of String)) As SimDocument
+        Dim document As New SimDocument
+        For Each line As String In text
+            document.Read(line)
+        Next
+        Return document
+    End Function
+
+    Private Sub Read(ByVal line As String)
+        Dim fields() As String = line.Split("|"c).Select(Function(f) f.Trim()).ToArray()
+        Select Case If(line.TrimStart().StartsWith("#") OrElse line.Trim() = "", "#", fields(0).ToLowerInvariant())
+            Case "#"
+                lines.Add(line)
+                Return
+            Case "simulation"
+                CallByName(Application.Simulation, fields(1), CallType.Set, CInt(fields(2)))
+                lines.Add(fields)
+            Case "block"
+                Dim newBlock As New Block(fields(1), fields(2), Me)
+                Flowsheet.Blocks(newBlock.Name) = newBlock
+                If Block Is Nothing Then Block = newBlock
+                lines.Add(line)
+            Case "stream"
+                Dim newStream As New Stream(fields(1), fields(2), Find(fields(3)), Find(fields(4)))
+                Flowsheet.Blocks(newStream.Name) = newStream
+                Flowsheet.Streams.Add(newStream)
+                lines.Add(line)
+            Case Else
+                ReadVariable(fields)
+        End Select
+    End Sub
+
+    Private Function Find(ByVal name As String) As Model
+        If name = "-" Then Return Nothing
+        Return Flowsheet.Blocks(name)
+    End Function
+
+    Private Sub ReadVariable(ByVal fields() As String)
+        Dim segments As List(Of String) = Model.SplitPath(fields(0)).ToList()
+        Dim holder As Model = Flowsheet.Blocks(segments(0))
+        For Each segment As String In segments.Skip(1).Take(segments.Count - 2)
+            Dim inner As Object = Nothing
+            If Not holder.Members.TryGetValue(segment, inner) Then
+                inner = New Model(segment, segment)
+                holder.Members(segment) = inner
+            End If
+            If TypeOf inner Is Variable AndAlso segments.Last().Equals("Components", StringComparison.OrdinalIgnoreCase) Then
+                DirectCast(inner, Variable).Components = fields(1).Split(";"c).ToList()
+                lines.Add(fields)
+                Return
+            End If
+            holder = DirectCast(inner, Model)
+        Next
+        Dim field = Function(i As Integer) If(fields.Length > i, fields(i), "")
+        Dim choices = If(field(4) = "", New String() {}, field(4).Split(";"c))
+        Dim newVariable As New Variable(field(1), field(2), field(3), choices)
+        holder.Members(segments.Last()) = newVariable
+        lines.Add(Tuple.Create(fields(0), newVariable))
+    End Sub
+
+    Public Sub Save(ByVal path As String)
+        IO.File.WriteAllLines(path, lines.Select(AddressOf Write))
+    End Sub
+
+    Private Function Write(ByVal line As Object) As String
+        If TypeOf line Is String Then Return CStr(line)
+        Dim entry = TryCast(line, Tuple(Of String, Variable))
+        If entry Is Nothing Then
+            Dim fields() As String = DirectCast(line, String())
+            If fields(0).ToLowerInvariant() = "simulation" Then
+                fields(2) = CStr(CallByName(Application.Simulation, fields(1), CallType.Get))
+            End If
+            Return String.Join(" | ", fields)
+        End If
+        Dim v As Variable = entry.Item2
+        Dim written() As String = {entry.Item1, v.ToText(), v.Units, v.spec, String.Join(";", v.Choices)}
+        Dim count As Integer = written.Length
+        While count > 2 AndAlso written(count - 1) = ""
+            count -= 1
+        End While
+        Return String.Join(" | ", written.Take(count))
+    End Function
+
+End Class
