@@ -6,3 +6,14 @@ Partial Module Harness
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 End Module
+
+Partial Module Harness
+    ''' <summary>
+    ''' Opens the control's context menu as a right click on it does.
+    ''' </summary>
+    Public Sub RightClick(ByVal target As Control)
+        Dim menu As ContextMenuStrip = target.ContextMenuStrip
+        menu.GetType().GetMethod("SetSourceControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {target})
+        menu.Show(target, New Drawing.Point(5, 5))
+    End Sub
+End Module

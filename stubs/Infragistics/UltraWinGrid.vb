@@ -66,6 +66,8 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(ByVal value As Object)
                 m_dataSource = value
+                ' Made now: made later, when an editor opens, the binding context would end the edit.
+                If BindingContext Is Nothing Then Return
                 MyBase.Rows.Clear()
                 MyBase.Columns.Clear()
                 Rows.Clear()
@@ -85,15 +87,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
             End Set
         End Property
-
-        ''' <summary>
-        ''' The binding context is made before the editor opens: made while it is open, it would end
-        ''' the edit at once.
-        ''' </summary>
-        Public Overrides Function BeginEdit(ByVal selectAll As Boolean) As Boolean
-            If BindingContext Is Nothing Then Return False
-            Return MyBase.BeginEdit(selectAll)
-        End Function
 
         Friend Function InnerRow(ByVal index As Integer) As DataGridViewRow
             Return MyBase.Rows(index)
