@@ -77,7 +77,7 @@ Partial Public Class Pipeconf3
     ''' Every value change is written to the model at once, not only on Enter.
     ''' </summary>
     Private Sub cbobtee_Change() Handles cbobtee.ValueChanged
-        ControlContext.brchteeno.value = CShort(cbobtee.Text)
+        ControlContext.brchteeno.value = Convert.ToInt16(cbobtee.Value)
     End Sub
     Private Sub cboDiaPartUOM_click() Handles cboDiaPartUOM.SelectedIndexChanged
         txtDiaPart.Text = FormatAsString(ControlContext.dia_part.value(cboDiaPartUOM.Text), Utils.numform)

@@ -180,8 +180,8 @@ Public Class PipeRes3
             .Rows(iNumPoints - 1).Cells(0).Value = "Outlet"
             ' Row 0 holds each column's unit. Its list comes from element 1 of the variable, and
             ' its starting value is that element's current unit.
-            .Rows(0).Cells(1).ValueList = DynamicsShared.VBUtils_class.SetDropdownList(ControlContext.pint(1).p.value(1))
-            .Rows(0).Cells(1).Value = ControlContext.pint(1).p.value(1).Units("CurrentUnits")
+            .Rows(0).Cells(1).ValueList = DynamicsShared.VBUtils_class.SetDropdownList(ControlContext.pint(1).p(1))
+            .Rows(0).Cells(1).Value = ControlContext.pint(1).p(1).Units("CurrentUnits")
             .Rows(0).Cells(1).Style = ColumnStyle.DropDownList
             .Rows(0).Cells(1).Appearance.BackColor = SystemColors.Control
             .Rows(0).Cells(2).ValueList = DynamicsShared.VBUtils_class.SetDropdownList(ControlContext.pint(1).T(1))
@@ -219,13 +219,13 @@ Public Class PipeRes3
                 ' The value is read in the unit named by the header cell's Text and stored as
                 ' formatted text. Model index is row - 1. Data cells are made read-only, so only
                 ' the unit row can be changed.
-                .Rows(i).Cells(1).Value = VBUtils_class.FormatAsString(cpipe.p.value(i - 1).value(.Rows(0).Cells(1).Text), "#0.000")
+                .Rows(i).Cells(1).Value = VBUtils_class.FormatAsString(cpipe.p(i - 1).value(.Rows(0).Cells(1).Text), "#0.000")
                 .Rows(i).Cells(1).Activation = Activation.NoEdit
                 ' Stores the header's unit on every point of this variable. Each rebuild resets
                 ' the grid and refills the header cell from element 1's Units("CurrentUnits"), not
                 ' from the grid, so the chosen unit has to live on the model to outlast the 5 s
                 ' refresh.
-                ControlContext.pint(1).p.value(i - 1).Units = .Rows(0).Cells(1).Text
+                ControlContext.pint(1).p(i - 1).Units = .Rows(0).Cells(1).Text
                 .Rows(i).Cells(2).Style = ColumnStyle.Default
                 .Rows(i).Cells(2).Value = VBUtils_class.FormatAsString(cpipe.T(i - 1).value(.Rows(0).Cells(2).Text), "#0.0")
                 .Rows(i).Cells(2).Activation = Activation.NoEdit

@@ -230,4 +230,44 @@ Partial Public Class Pipeconf3
 		End Get
 	End Property
 
+	''' <summary>
+	''' Initializes the pipe in one run: with FlashInitRequired "Yes" the pipe starts its own flashes.
+	''' Only for a square simulation and the "Integrate" method.
+	''' </summary>
+	Private Sub cmdInitial_Click() Handles cmdInitial.Click
+		If ControlContext.Application.Simulation.Degrees <> 0 Then
+			lblrunstat.ForeColor = Color.Yellow
+			lblrunstat.Text = "Simulation not square"
+			ControlContext.Application.msg("Simulation not square")
+			Exit Sub
+		End If
+		If ControlContext.pipmeth.value <> "Integrate" Then
+			Utils.ADMsgBox("Can only initialize pipe with Solution method Momentum", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
+			Exit Sub
+		End If
+
+		lblrunstat.ForeColor = Color.Black
+		lblrunstat.Text = "Running..."
+		lblrunstat.Refresh()
+		ControlContext.FlashInitRequired.value = "Yes"
+		ControlContext.Application.Simulation.RunMode = "Initialization"
+		ControlContext.Application.msg("====================================")
+		ControlContext.Application.msg("Pipe " + ControlContext.Name + " initialization:")
+		ControlContext.Application.msg("====================================")
+
+		' Solver exceptions are ignored during Run; Simulation.Successful tells the outcome.
+		On Error Resume Next
+		ControlContext.Application.Simulation.Run(True)
+		On Error GoTo 0
+
+		If ControlContext.Application.Simulation.Successful = 0 Then
+			lblrunstat.ForeColor = Color.Red
+			lblrunstat.Text = "Initialization run failed"
+			ControlContext.Application.msg("Initialization run failed")
+		Else
+			lblrunstat.Text = "Initialization run succeeded"
+		End If
+		Call Update_values(True)
+	End Sub
+
 End Class
