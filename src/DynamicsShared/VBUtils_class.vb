@@ -151,7 +151,8 @@ Public Class VBUtils_class
             Dim cells = row.Cells.Where(Function(cell) cell.Selected).Select(Function(cell) cell.Text).ToList()
             If cells.Count > 0 Then lines.Add(String.Join(vbTab, cells))
         Next
-        If lines.Count > 0 Then Clipboard.SetText(String.Join(vbCrLf, lines))
+        Dim text As String = String.Join(vbCrLf, lines)
+        If text <> "" Then Clipboard.SetText(text)
     End Sub
 
 End Class
