@@ -174,7 +174,9 @@ Public Class PipeConf3Tests
         block.Voidage.value = 0.5
         DoubleClick(form.FrmMain)
         Assert.Equal("0.5", form.txtVoidage.Text)
-        Assert.Null(form.UserShutdownControl().MyTab)
+        Dim utils As DynamicsShared.VBUtils_class = form.GetType().GetField("Utils", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+        form.FindForm().Close()
+        Assert.Null(utils.MyTab)
     End Sub
 
     <Fact>

@@ -182,8 +182,10 @@ Public Class PipeConfTests
         block.l.value("m") = 42
         DoubleClick(form.FrmMain)
         Assert.Equal("42.0", form.txtLength.Text)
-        Dim utils = form.UserShutdownControl()
+        Dim utils As DynamicsShared.VBUtils_class = form.GetType().GetField("Utils", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+        form.FindForm().Close()
         Assert.Null(utils.MyTab)
+        Assert.Null(utils.compset)
     End Sub
 
 End Class
