@@ -7,7 +7,7 @@ Imports SimulationHost
 ''' Opens a form as the runner does and drives it as a user would: keys, focus leaving, picks in a
 ''' grid's unit row, and answers to the dialogs it shows.
 ''' </summary>
-Partial Public Module Harness
+Public Module Harness
 
     Public Function Load(ByVal name As String) As SimDocument
         Return SimDocument.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", name))
@@ -101,4 +101,30 @@ Partial Public Module Harness
         End Using
     End Function
 
+    ''' <summary>
+    ''' A click of the mouse on the control: a check box or option button toggles as it does for a user.
+    ''' </summary>
+    Public Sub Click(ByVal target As Control)
+        Raise(target, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the control's context menu as a right click on it does.
+    ''' </summary>
+    Public Sub RightClick(ByVal target As Control)
+        Dim menu As ContextMenuStrip = target.ContextMenuStrip
+        menu.GetType().GetMethod("SetSourceControl", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(menu, {target})
+        menu.Show(target, New Drawing.Point(5, 5))
+    End Sub
+
+    ''' <summary>
+    ''' A click on a cell of the grid.
+    ''' </summary>
+    Public Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+    End Sub
+
+    Public Function Captions(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid) As String()
+        Return grid.DisplayLayout.Bands(0).Columns.Select(Function(c) c.Header.Caption).ToArray()
+    End Function
 End Module

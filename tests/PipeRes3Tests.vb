@@ -10,10 +10,6 @@ Public Class PipeRes3Tests
         Return Harness.Open(document, "ADPChangers38_0.PipeRes3")
     End Function
 
-    Private Shared Function Captions(ByVal grid As UltraGrid) As String()
-        Return grid.DisplayLayout.Bands(0).Columns.Select(Function(c) c.Header.Caption).ToArray()
-    End Function
-
     Private Shared Sub Wait(ByVal seconds As Double)
         Dim until As Date = Date.Now.AddSeconds(seconds)
         While Date.Now < until
@@ -97,7 +93,7 @@ Public Class PipeRes3Tests
         Dim form = OpenForm()
         form.TabMain.SelectedIndex = 1
         Dim grid = form.UltraGrid_Velocity
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(0, 0)})
+        ClickCell(grid, 0, 0)
         RightClick(grid)
         form.CopyToolStripMenuItem.PerformClick()
         Dim lines = Clipboard.GetText().Split({vbCrLf}, StringSplitOptions.None)

@@ -14,10 +14,6 @@ Public Class PipeResTests
         Return grid.Rows.Select(Function(r) r.Cells(index).Text).ToArray()
     End Function
 
-    Private Shared Function Captions(ByVal grid As UltraGrid) As String()
-        Return grid.DisplayLayout.Bands(0).Columns.Select(Function(c) c.Header.Caption).ToArray()
-    End Function
-
     <Fact>
     Public Sub OpensWithAProfileRowAPoint()
         Dim form = OpenForm()
@@ -70,8 +66,7 @@ Public Class PipeResTests
     Public Sub CopyPutsTheSelectedCellsOnTheClipboard()
         Dim form = OpenForm()
         Dim grid = form.UltraGrid_General
-        Dim clickCell = GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        clickCell.Invoke(grid, {New DataGridViewCellEventArgs(0, 0)})
+        ClickCell(grid, 0, 0)
         Assert.True(grid.Rows(5).Cells(5).Selected)
         RightClick(grid)
         form.CopyToolStripMenuItem.PerformClick()
