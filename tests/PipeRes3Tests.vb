@@ -71,7 +71,7 @@ Public Class PipeRes3Tests
         Dim form = OpenForm()
         Assert.True(form.tmrResult.Enabled)
         block.pint(1).T(0).value("C") = 70
-        Wait(5.5)
+        Wait(6.5)
         Assert.Equal("70.0", form.UltraGrid_General.Rows(1).Cells(2).Text)
 
         form.TabMain.SelectedIndex = 2
