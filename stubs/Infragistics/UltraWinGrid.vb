@@ -88,6 +88,10 @@ Namespace Infragistics.Win.UltraWinGrid
             End Set
         End Property
 
+        Private Function CurrentCellArgs() As CellEventArgs
+            Return New CellEventArgs(Rows(CurrentCell.RowIndex).Cells(CurrentCell.ColumnIndex))
+        End Function
+
         Friend Function InnerRow(ByVal index As Integer) As DataGridViewRow
             Return MyBase.Rows(index)
         End Function
@@ -106,7 +110,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnCurrentCellDirtyStateChanged(ByVal e As EventArgs)
             MyBase.OnCurrentCellDirtyStateChanged(e)
             If IsCurrentCellDirty AndAlso Not TypeOf CurrentCell Is DataGridViewComboBoxCell Then
-                RaiseEvent CellChange(Me, New CellEventArgs(Rows(CurrentCell.RowIndex).Cells(CurrentCell.ColumnIndex)))
+                RaiseEvent CellChange(Me, CurrentCellArgs())
             End If
         End Sub
 
@@ -131,15 +135,15 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Sub ListPick(ByVal sender As Object, ByVal e As EventArgs)
             If Not IsCurrentCellInEditMode Then Return
             CurrentCell.Value = m_listEditor.SelectedItem
-            RaiseEvent CellChange(Me, New CellEventArgs(Rows(CurrentCell.RowIndex).Cells(CurrentCell.ColumnIndex)))
+            RaiseEvent CellChange(Me, CurrentCellArgs())
         End Sub
 
         Private Sub ListDropDown(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent BeforeCellListDropDown(Me, New CellEventArgs(Rows(CurrentCell.RowIndex).Cells(CurrentCell.ColumnIndex)))
+            RaiseEvent BeforeCellListDropDown(Me, CurrentCellArgs())
         End Sub
 
         Private Sub ListCloseUp(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent AfterCellListCloseUp(Me, New CellEventArgs(Rows(CurrentCell.RowIndex).Cells(CurrentCell.ColumnIndex)))
+            RaiseEvent AfterCellListCloseUp(Me, CurrentCellArgs())
         End Sub
 
         ''' <summary>
