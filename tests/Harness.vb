@@ -25,18 +25,63 @@ Public Module Harness
     End Sub
 
     ''' <summary>
-    ''' Types the keys into the box; a key that the box's handler refuses is not written.
+    ''' Hands the control a window message, as the message loop does.
+    ''' </summary>
+    Private Sub Send(ByVal target As Control, ByVal windowMessage As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
+        Dim m As Message = Message.Create(target.Handle, windowMessage, New IntPtr(wParam), New IntPtr(lParam))
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {m})
+    End Sub
+
+    ''' <summary>
+    ''' A key pressed and released on the control.
+    ''' </summary>
+    Public Sub Key(ByVal target As Control, ByVal pressed As Keys)
+        Deliver(target, &H100, pressed)
+        If Not target.IsDisposed Then Send(target, &H101, pressed, 0)
+    End Sub
+
+    ''' <summary>
+    ''' A keyboard message as the message loop delivers it: the control and its parents may take
+    ''' it first, else its window procedure gets it.
+    ''' </summary>
+    Private Sub Deliver(ByVal target As Control, ByVal windowMessage As Integer, ByVal wParam As Integer)
+        Dim m As Message = Message.Create(target.Handle, windowMessage, New IntPtr(wParam), IntPtr.Zero)
+        If target.PreProcessControlMessage(m) <> PreProcessControlState.MessageProcessed Then Send(target, windowMessage, wParam, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Brings the control into view as a user does, by clicking the tab that holds it.
+    ''' </summary>
+    Private Sub Reach(ByVal target As Control)
+        Dim holder As Control = target.Parent
+        While holder IsNot Nothing
+            Dim page = TryCast(holder, TabPage)
+            If page IsNot Nothing AndAlso page.Parent IsNot Nothing Then DirectCast(page.Parent, TabControl).SelectedTab = page
+            holder = holder.Parent
+        End While
+    End Sub
+
+    ''' <summary>
+    ''' Clicks into the box, selects what it holds and types over it; a key that the box's handler
+    ''' refuses is not written.
     ''' </summary>
     Public Sub Type(ByVal box As TextBox, ByVal keys As String)
+        Reach(box)
+        Assert.True(box.Focus(), box.Name & " takes the focus")
+        box.SelectAll()
         For Each key As Char In keys
-            Dim e As New KeyPressEventArgs(key)
-            Raise(box, "OnKeyPress", e)
-            If Not e.Handled AndAlso key >= " "c Then box.Text &= key
+            Deliver(box, &H102, AscW(key))
         Next
     End Sub
 
+    ''' <summary>
+    ''' Moves the focus out of the box to the next control, as Tab does.
+    ''' </summary>
     Public Sub Leave(ByVal box As Control)
-        Raise(box, "OnLostFocus", EventArgs.Empty)
+        Reach(box)
+        Assert.True(box.Focus(), box.Name & " takes the focus")
+        box.FindForm().SelectNextControl(box, True, True, True, True)
+        Assert.False(box.Focused)
     End Sub
 
     Public Sub DoubleClick(ByVal target As Control)
@@ -44,13 +89,31 @@ Public Module Harness
     End Sub
 
     ''' <summary>
-    ''' Picks a value in the drop-down of a grid cell, as a user would.
+    ''' Opens the drop-down list of a grid cell with the mouse: one click makes the cell current, the
+    ''' next edits it, and a click on the editor drops its list.
+    ''' </summary>
+    Public Function DropDown(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer) As ComboBox
+        ClickCell(grid, row, column)
+        If Not grid.IsCurrentCellInEditMode Then ClickCell(grid, row, column)
+        Dim list = DirectCast(grid.EditingControl, ComboBox)
+        Press(list, New Drawing.Point(list.Width - 5, list.Height \ 2))
+        Assert.True(list.DroppedDown)
+        Return list
+    End Function
+
+    ''' <summary>
+    ''' Picks a value in the drop-down of a grid cell as a user does: the list opened, the arrow
+    ''' keys to the value, Enter.
     ''' </summary>
     Public Sub Pick(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer, ByVal value As String)
-        grid.CurrentCell = grid(column, row)
-        grid.BeginEdit(False)
-        DirectCast(grid.EditingControl, ComboBox).SelectedItem = value
-        grid.EndEdit()
+        Dim list = DropDown(grid, row, column)
+        Dim wanted As Integer = list.Items.IndexOf(value)
+        Assert.InRange(wanted, 0, list.Items.Count - 1)
+        For i As Integer = 1 To list.Items.Count
+            If list.SelectedIndex = wanted Then Exit For
+            Key(list, If(list.SelectedIndex < wanted, Keys.Down, Keys.Up))
+        Next
+        Key(list, Keys.Enter)
     End Sub
 
     ''' <summary>
@@ -105,23 +168,26 @@ Public Module Harness
     ''' A click of the mouse on the control: a check box or option button toggles as it does for a user.
     ''' </summary>
     Public Sub Click(ByVal target As Control)
-        Raise(target, "OnClick", EventArgs.Empty)
+        Reach(target)
+        Press(target, New Drawing.Point(target.Width \ 2, target.Height \ 2))
     End Sub
 
     ''' <summary>
-    ''' Opens the control's context menu as a right click on it does.
+    ''' A press and release of the mouse button at that point of the control.
     ''' </summary>
-    Public Sub RightClick(ByVal target As Control)
-        Dim menu As ContextMenuStrip = target.ContextMenuStrip
-        menu.GetType().GetMethod("SetSourceControl", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(menu, {target})
-        menu.Show(target, New Drawing.Point(5, 5))
+    Public Sub Press(ByVal target As Control, ByVal at As Drawing.Point, Optional ByVal button As MouseButtons = MouseButtons.Left)
+        Dim down As Integer = If(button = MouseButtons.Right, &H204, &H201)
+        Dim position As Integer = (at.Y << 16) Or at.X
+        Send(target, down, If(button = MouseButtons.Right, 2, 1), position)
+        Send(target, down + 1, 0, position)
     End Sub
 
     ''' <summary>
-    ''' A click on a cell of the grid.
+    ''' A click in the middle of a cell of the grid; the right button opens the grid's context menu.
     ''' </summary>
-    Public Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+    Public Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer, Optional ByVal button As MouseButtons = MouseButtons.Left)
+        Dim cell As Drawing.Rectangle = grid.GetCellDisplayRectangle(column, row, False)
+        Press(grid, New Drawing.Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2), button)
     End Sub
 
     Public Function Captions(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid) As String()

@@ -92,16 +92,16 @@ Public Class PipeConf3Tests
     <Fact>
     Public Sub NumberBoxesStoreInTheShownUnitAndRefuseLetters()
         Dim form = OpenForm()
+        Click(form.chkPackedBed)
         form.cboDiaPartUOM.SelectedItem = "cm"
-        form.txtDiaPart.Text = ""
         Type(form.txtDiaPart, "0.8q" & vbCr)
         Assert.Equal(8.0, CDbl(block.dia_part.value("mm")), 6)
         Type(form.txtDiaPart, "7" & ChrW(27))
         Assert.Equal("0.8", form.txtDiaPart.Text)
-        form.txtVoidage.Text = "0.35"
+        Type(form.txtVoidage, "0.35")
         Leave(form.txtVoidage)
         Assert.Equal(0.35, block.Voidage.value)
-        form.Txtnpts.Text = "8"
+        Type(form.Txtnpts, "8")
         Leave(form.Txtnpts)
         Assert.Equal(8.0, block.NPTS.value)
         Assert.Equal(0.125, block.pint(1).XLen.SpacingPreference.value)

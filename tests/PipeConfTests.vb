@@ -96,23 +96,22 @@ Public Class PipeConfTests
     Public Sub NumberBoxesStoreInTheShownUnitAndRefuseLetters()
         Dim form = OpenForm()
         form.cbolengthuom.SelectedItem = "ft"
-        form.txtLength.Text = ""
         Type(form.txtLength, "5x0" & vbCr)
         Assert.Equal(15.24, CDbl(block.l.value("m")), 6)
         Assert.Equal("50.0", form.txtLength.Text)
         Type(form.txtLength, "9" & ChrW(27))
         Assert.Equal("50.0", form.txtLength.Text)
-        form.txtLength.Text = ""
+        Type(form.txtLength, ChrW(8))
         Leave(form.txtLength)
         Assert.Equal("50.0", form.txtLength.Text)
-        form.Txtnpts.Text = "8"
+        Type(form.Txtnpts, "8")
         Leave(form.Txtnpts)
         Assert.Equal(8.0, block.NPTS.value)
-        form.txtMisc.Text = "2.5"
+        Type(form.txtMisc, "2.5")
         Leave(form.txtMisc)
         Assert.Equal(2.5, block.ldiam.value)
-        form.sstabconfigure.SelectedIndex = 4
-        form.txtVisA.Text = "3.5"
+        Click(form.chkLiqVisc)
+        Type(form.txtVisA, "3.5")
         Leave(form.txtVisA)
         Assert.Equal(3.5, block.pint(1).viscA.value)
     End Sub

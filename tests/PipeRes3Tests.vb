@@ -28,6 +28,10 @@ Public Class PipeRes3Tests
         Assert.Equal({"C", "50.0"}, {general.Rows(0).Cells(2).Text, general.Rows(1).Cells(2).Text})
         Assert.Equal({"Variables", "Liquid Velocity", "Vapor Velocity", "Slip"}, Captions(form.UltraGrid_Velocity))
         Assert.Equal("1.5000", form.UltraGrid_Velocity.Rows(1).Cells(3).Text)
+        Dim velocity As DataGridView = form.UltraGrid_Velocity
+        For Each row As DataGridViewRow In velocity.Rows
+            Assert.All(row.Cells.Cast(Of DataGridViewCell), Sub(cell) Assert.InRange(cell.PreferredSize.Width, 0, cell.OwningColumn.Width))
+        Next
         Assert.Equal({"Variables", "Mixed Density", "Liquid Density", "Vapor Density", "Liquid Viscosity", "Surface Tension"}, Captions(form.UltraGrid_Properties))
         Assert.Equal("0.5500", form.UltraGrid_Properties.Rows(1).Cells(4).Text)
     End Sub
@@ -70,19 +74,16 @@ Public Class PipeRes3Tests
     Public Sub RefreshesEvery5SecondsUnlessAListIsOpenOrTheFormHidden()
         Dim form = OpenForm()
         Assert.True(form.tmrResult.Enabled)
+        Dim list = DropDown(form.UltraGrid_General, 0, 2)
+        Assert.False(form.tmrResult.Enabled, "list open")
+        Key(list, Keys.Escape)
+        Assert.True(form.tmrResult.Enabled, "list closed with Esc")
+        list = DropDown(form.UltraGrid_General, 0, 2)
+        Key(list, Keys.Enter)
+        Assert.True(form.tmrResult.Enabled, "list closed with Enter")
         block.pint(1).T(0).value("C") = 70
         Wait(6.5)
         Assert.Equal("70.0", form.UltraGrid_General.Rows(1).Cells(2).Text)
-
-        form.TabMain.SelectedIndex = 2
-        Dim grid = form.UltraGrid_Properties
-        grid.CurrentCell = grid(1, 0)
-        grid.BeginEdit(False)
-        Dim list = DirectCast(grid.EditingControl, ComboBox)
-        list.DroppedDown = True
-        Assert.False(form.tmrResult.Enabled, "list open")
-        list.DroppedDown = False
-        Assert.True(form.tmrResult.Enabled)
 
         form.Hide()
         Assert.False(form.tmrResult.Enabled, "hidden")
@@ -94,7 +95,7 @@ Public Class PipeRes3Tests
         form.TabMain.SelectedIndex = 1
         Dim grid = form.UltraGrid_Velocity
         ClickCell(grid, 0, 0)
-        RightClick(grid)
+        ClickCell(grid, 3, 2, MouseButtons.Right)
         form.CopyToolStripMenuItem.PerformClick()
         Dim lines = Clipboard.GetText().Split({vbCrLf}, StringSplitOptions.None)
         Assert.Equal(6, lines.Length)

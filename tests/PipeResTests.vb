@@ -68,7 +68,7 @@ Public Class PipeResTests
         Dim grid = form.UltraGrid_General
         ClickCell(grid, 0, 0)
         Assert.True(grid.Rows(5).Cells(5).Selected)
-        RightClick(grid)
+        ClickCell(grid, 3, 2, MouseButtons.Right)
         form.CopyToolStripMenuItem.PerformClick()
         Dim lines = Clipboard.GetText().Split({vbCrLf}, StringSplitOptions.None)
         Assert.Equal(6, lines.Length)

@@ -96,10 +96,31 @@ Namespace Infragistics.Win.UltraWinGrid
             Return MyBase.Rows(index)
         End Function
 
-        Protected Overrides Sub OnCellClick(ByVal e As DataGridViewCellEventArgs)
-            MyBase.OnCellClick(e)
-            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+        ''' <summary>
+        ''' A right click opens the context menu and leaves the selection as it is.
+        ''' </summary>
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            If e.Button <> MouseButtons.Right Then MyBase.OnMouseDown(e)
+        End Sub
+
+        ''' <summary>
+        ''' ClickCell fires when the button is released, after the grid has selected the clicked
+        ''' cell, so that a handler's own selection stands.
+        ''' </summary>
+        Protected Overrides Sub OnCellMouseUp(ByVal e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseUp(e)
+            If e.Button = MouseButtons.Left AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                 RaiseEvent ClickCell(Me, New ClickCellEventArgs(Rows(e.RowIndex).Cells(e.ColumnIndex)))
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' Columns that size themselves fit each value as it is filled in.
+        ''' </summary>
+        Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellValueChanged(e)
+            If e.ColumnIndex >= 0 AndAlso AutoSizeColumnsMode <> DataGridViewAutoSizeColumnsMode.None Then
+                AutoResizeColumn(e.ColumnIndex, CType(AutoSizeColumnsMode, DataGridViewAutoSizeColumnMode))
             End If
         End Sub
 
@@ -120,12 +141,14 @@ Namespace Infragistics.Win.UltraWinGrid
                 RemoveHandler m_listEditor.DropDown, AddressOf ListDropDown
                 RemoveHandler m_listEditor.DropDownClosed, AddressOf ListCloseUp
                 RemoveHandler m_listEditor.SelectedIndexChanged, AddressOf ListPick
+                RemoveHandler m_listEditor.ParentChanged, AddressOf ListEditorRemoved
             End If
             m_listEditor = TryCast(e.Control, ComboBox)
             If m_listEditor IsNot Nothing Then
                 AddHandler m_listEditor.DropDown, AddressOf ListDropDown
                 AddHandler m_listEditor.DropDownClosed, AddressOf ListCloseUp
                 AddHandler m_listEditor.SelectedIndexChanged, AddressOf ListPick
+                AddHandler m_listEditor.ParentChanged, AddressOf ListEditorRemoved
             End If
         End Sub
 
@@ -140,6 +163,14 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub ListDropDown(ByVal sender As Object, ByVal e As EventArgs)
             RaiseEvent BeforeCellListDropDown(Me, CurrentCellArgs())
+        End Sub
+
+        ''' <summary>
+        ''' Enter or Esc ends the edit with the list still open: the list is closed with it, so
+        ''' that AfterCellListCloseUp fires however the list closes.
+        ''' </summary>
+        Private Sub ListEditorRemoved(ByVal sender As Object, ByVal e As EventArgs)
+            If m_listEditor.Parent Is Nothing AndAlso m_listEditor.DroppedDown Then m_listEditor.DroppedDown = False
         End Sub
 
         Private Sub ListCloseUp(ByVal sender As Object, ByVal e As EventArgs)
@@ -429,7 +460,10 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim value As Object = old.Value
             Dim style As DataGridViewCellStyle = old.Style
             Dim locked As Boolean = old.ReadOnly
-            grid.InnerRow(Row.Index).Cells(Column.Index) = replacement
+            Dim cells As DataGridViewCellCollection = grid.InnerRow(Row.Index).Cells
+            cells(Column.Index) = replacement
+            ' Mono inserts the new cell rather than replacing the old one, which then goes.
+            If cells.Count > grid.ColumnCount Then cells.Remove(old)
             replacement.Value = value
             replacement.Style = style
             replacement.ReadOnly = locked
