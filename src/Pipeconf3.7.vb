@@ -192,7 +192,6 @@ Partial Public Class Pipeconf3
         End If
         chkChokingCalc.Checked = (ControlContext.ChokingCalc.value = "Yes")
 
-        Utils.compset = ControlContext.ComponentList.Components
         Utils.InitCbo(cboComponentList, ControlContext.ComponentList)
         Utils.InitCbo(cboValidPhases, ControlContext.ValidPhases)
         Utils.InitCbo(cboPipMeth, ControlContext.pipmeth)

@@ -9,10 +9,10 @@ Public Class formUpstreamBlockName
     Public Block As Object
     Public bCancel As Boolean = True
 
-    Friend WithEvents lblBlockName As New Label With {.Text = "Upstream block name:", .Location = New Point(12, 15), .AutoSize = True}
-    Friend WithEvents txtBlockName As New TextBox With {.Location = New Point(130, 12), .Size = New Size(150, 20)}
-    Friend WithEvents cmdOK As New Button With {.Text = "OK", .Location = New Point(124, 45), .Size = New Size(75, 23)}
-    Friend WithEvents cmdCancel As New Button With {.Text = "Cancel", .Location = New Point(205, 45), .Size = New Size(75, 23), .DialogResult = DialogResult.Cancel}
+    Friend WithEvents lblBlockName As New Label With {.Text = "Upstream block name:", .Location = New Point(12, 9), .AutoSize = True}
+    Friend WithEvents txtBlockName As New TextBox With {.Location = New Point(12, 27), .Size = New Size(268, 20)}
+    Friend WithEvents cmdOK As New Button With {.Text = "OK", .Location = New Point(124, 57), .Size = New Size(75, 23)}
+    Friend WithEvents cmdCancel As New Button With {.Text = "Cancel", .Location = New Point(205, 57), .Size = New Size(75, 23), .DialogResult = DialogResult.Cancel}
 
     Public Sub New()
         Text = "Pipe Initialization"
@@ -20,7 +20,7 @@ Public Class formUpstreamBlockName
         MaximizeBox = False
         MinimizeBox = False
         StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(292, 80)
+        ClientSize = New Size(292, 92)
         Controls.AddRange(New Control() {lblBlockName, txtBlockName, cmdOK, cmdCancel})
         AcceptButton = cmdOK
         CancelButton = cmdCancel

@@ -122,6 +122,7 @@ Public Module Harness
     Public Function Answering(ByVal action As Action, ByVal answer As Func(Of Form, DialogResult)) As List(Of String)
         Dim texts As New List(Of String)
         Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick,
                 Sub()
@@ -129,12 +130,19 @@ Public Module Harness
                         If known.Contains(dialog) OrElse Not dialog.Visible Then Continue For
                         known.Add(dialog)
                         texts.Add(DialogText(dialog))
-                        dialog.DialogResult = answer(dialog)
+                        Try
+                            dialog.DialogResult = answer(dialog)
+                        Catch ex As Exception
+                            ' A failed check closes the dialog and fails the test once the action ends.
+                            failure = If(failure, Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex))
+                            dialog.DialogResult = DialogResult.Cancel
+                        End Try
                     Next
                 End Sub
             timer.Start()
             action()
         End Using
+        failure?.Throw()
         Return texts
     End Function
 

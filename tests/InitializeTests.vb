@@ -18,7 +18,8 @@ Public Class InitializeTests
 
     <Fact>
     Public Sub StagedRunSeedsTheTwoPhasePipeAndResetsTheSpecs()
-        Dim doc = Document()
+        Dim doc = Document("Flash1.pflash2_instant(1).T | 55 | C", "Flash1.pflash2_instant(1).T | 328.15 | K",
+                          "Flash1.pflash2_instant(1).P | 10.5 | bar", "Flash1.pflash2_instant(1).P | 1050 | kPa")
         Dim block As Object = doc.Block
         Dim form As ADPChangers.Pipeconf = Open(doc, "ADPChangers38_0.PipeConf")
         Dim output As String = Nothing
@@ -104,8 +105,9 @@ Public Class InitializeTests
         Dim output As String = Nothing
         Initialize(form, Function(d)
                              Dim dialog = DirectCast(d, ADPChangers.formUpstreamBlockName)
-                             dialog.txtBlockName.Text = "Flash1"
-                             dialog.cmdOK.PerformClick()
+                             Assert.False(dialog.lblBlockName.Bounds.IntersectsWith(dialog.txtBlockName.Bounds))
+                             Type(dialog.txtBlockName, "Flash1")
+                             Click(dialog.cmdOK)
                              Return DialogResult.OK
                          End Function, output)
         Assert.Equal("Initialization run succeeded", form.lblrunstat.Text)

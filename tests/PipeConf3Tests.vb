@@ -105,6 +105,9 @@ Public Class PipeConf3Tests
         Leave(form.Txtnpts)
         Assert.Equal(8.0, block.NPTS.value)
         Assert.Equal(0.125, block.pint(1).XLen.SpacingPreference.value)
+        form.cboruffuom.SelectedItem = "in"
+        Leave(form.txtruff)
+        Assert.Equal(0.05, CDbl(block.roughness.value("mm")), 12)
     End Sub
 
     <Fact>

@@ -114,6 +114,10 @@ Public Class PipeConfTests
         Type(form.txtVisA, "3.5")
         Leave(form.txtVisA)
         Assert.Equal(3.5, block.pint(1).viscA.value)
+        Click(form.chkVapVisc)
+        form.cboVapViscUOM.SelectedItem = "lb/ft/s"
+        Leave(form.txtVapVisc)
+        Assert.Equal(0.012, CDbl(block.pint(1).vapvisc.value("cP")), 12)
     End Sub
 
     <Fact>

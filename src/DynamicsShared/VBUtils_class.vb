@@ -71,10 +71,11 @@ Public Class VBUtils_class
     End Sub
 
     ''' <summary>
-    ''' Stores the box's number in the given units; anything else puts the block's value back.
+    ''' Stores the typed number in the given units; when nothing was typed, or what was typed is
+    ''' no number, the box shows the block's value again.
     ''' </summary>
     Public Sub Numbox_CheckandSet(ByVal box As TextBox, ByVal variable As Object, ByVal units As String)
-        If IsNumeric(box.Text) Then variable.value(units) = CDbl(box.Text)
+        If Editing AndAlso IsNumeric(box.Text) Then variable.value(units) = CDbl(box.Text)
         box.Text = FormatAsString(variable.value(units), numform)
         Editing = False
     End Sub
@@ -89,13 +90,14 @@ Public Class VBUtils_class
     End Function
 
     ''' <summary>
-    ''' Starts the target flash from the source: temperature, pressure and the phase compositions
-    ''' of every component. A two-phase flash holds x and y, a three-phase one x1, x2 and y; a
-    ''' three-phase target fed from a two-phase source starts both liquids from its liquid.
+    ''' Starts the target flash from the source: temperature and pressure, read in the target's
+    ''' units, and the phase compositions of every component. A two-phase flash holds x and y, a
+    ''' three-phase one x1, x2 and y; a three-phase target fed from a two-phase source starts both
+    ''' liquids from its liquid.
     ''' </summary>
     Public Sub Init_Flash(ByVal target As Object, ByVal source As Object, ByVal threePhase As Boolean, ByVal sourceThreePhase As Boolean)
-        target.T.value = source.T.value
-        target.P.value = source.P.value
+        target.T.value = source.T.value(target.T.Units)
+        target.P.value = source.P.value(target.P.Units)
         For Each component As String In compset
             target.y(component).value = source.y(component).value
             Dim liquid As Object = If(sourceThreePhase, source.x1(component).value, source.x(component).value)
