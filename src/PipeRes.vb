@@ -370,7 +370,7 @@ Imports Infragistics.Win.UltraWinDataSource
     Sub inintVelocity()
         ' This reduces to homo OrElse liqonly OrElse vaponly. A homogeneous, liquid-only or
         ' vapor-only pipe gets one Velocity column; otherwise there are separate liquid and vapor
-        ' columns. Captions and pickers below are chosen by homo alone.
+        ' columns.
         Dim blsinglephase As Boolean = Not (homo = False AndAlso liqonly = False) OrElse vaponly = True
 
         With ultraDataSource_Velocity
@@ -403,7 +403,7 @@ Imports Infragistics.Win.UltraWinDataSource
             .DisplayLayout.Bands(0).Columns(0).Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Center
             .DisplayLayout.Bands(0).Columns(0).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            If homo = True Then
+            If blsinglephase = True Then
                 .DisplayLayout.Bands(0).Columns(1).Header.Caption = "Velocity"
                 .DisplayLayout.Bands(0).Columns(1).Header.Appearance.BackColor = System.Drawing.SystemColors.Control
                 .DisplayLayout.Bands(0).Columns(1).Header.Appearance.TextHAlign = Infragistics.Win.HAlign.Center
@@ -439,9 +439,9 @@ Imports Infragistics.Win.UltraWinDataSource
             .Rows(iNumPoints - 1).Cells(0).Value = "Outlet"
 
 
-            If homo = True Then
-                ' A homogeneous model gets one picker built from vel_(1). Otherwise there are
-                ' separate pickers from vell_(1) and velv_(1).
+            If blsinglephase = True Then
+                ' A single-phase or homogeneous pipe gets one picker built from vel_(1).
+                ' Otherwise there are separate pickers from vell_(1) and velv_(1).
                 .Rows(0).Cells(1).ValueList = DynamicsShared.VBUtils_class.SetDropdownList(ControlContext.pint(1).vel_(1))
                 .Rows(0).Cells(1).Value = ControlContext.pint(1).vel_(1).Units("CurrentUnits")
                 .Rows(0).Cells(1).Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList
@@ -482,7 +482,7 @@ Imports Infragistics.Win.UltraWinDataSource
 
             Dim j As Integer
             For j = 1 To iNumPoints - 1
-                If homo = True Then
+                If blsinglephase = True Then
                     .Rows(j).Cells(1).Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Default
                     .Rows(j).Cells(1).Value = DynamicsShared.VBUtils_class.FormatAsString(cpipe.vel_(j - 1).value(.Rows(0).Cells(1).Text), "#0.00")
                     .Rows(j).Cells(1).Activation = Infragistics.Win.UltraWinGrid.Activation.Disabled

@@ -32,9 +32,11 @@ Partial Public Class Pipeconf
                 ' "Const-dp-dl".
                 Call ShowTab(sstabconfigure, "_sstabconfigure_TabPage4", 4)
                 pipesub = ControlContext.pint(1)
+                pipesub_str = "pint(1)"
             Case "Const-dp-dl"
                 Call Pipeconf3.HideTab(sstabconfigure, "_sstabconfigure_TabPage4")
                 pipesub = ControlContext.pcdp(1)
+                pipesub_str = "pcdp(1)"
             Case Else
                 VBUtils_class.ADMsgBox("Unknown pipe model: " + ControlContext.pipmeth.value)
                 Stop

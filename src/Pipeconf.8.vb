@@ -59,13 +59,13 @@ Partial Public Class Pipeconf
                 Me.txtVapVisc.Text = Me.pipesub.vapvisc.value
             End If
         End If
-        ' The model's fitting counts are assigned as text to the NumericUpDown controls.
-        Me.cbobtee.Text = Me.ControlContext.brchteeno.value
-        Me.cbobvalve.Text = Me.ControlContext.butvalno.value
-        Me.cboelbow.Text = Me.ControlContext.elbowno.value
-        Me.cbogvalve.Text = Me.ControlContext.gatvalno.value
+        ' The model's fitting counts are loaded as the NumericUpDown controls' values.
+        Me.cbobtee.Value = Me.ControlContext.brchteeno.value
+        Me.cbobvalve.Value = Me.ControlContext.butvalno.value
+        Me.cboelbow.Value = Me.ControlContext.elbowno.value
+        Me.cbogvalve.Value = Me.ControlContext.gatvalno.value
 
-        Me.cbostee.Text = Me.ControlContext.strteeno.value
+        Me.cbostee.Value = Me.ControlContext.strteeno.value
         Me.txtMisc.Text = Me.ControlContext.ldiam.value
         If Me.ControlContext.FitCalc.value = "Yes" Then
             Me.chkFitCalc.Checked = True

@@ -68,11 +68,11 @@ Partial Public Class Pipeconf3
         End If
         '***Update Configuration Tab***
         '***Update Pressure Drop Input Data***
-        cbobtee.Text = ControlContext.brchteeno.value
-        cbobvalve.Text = ControlContext.butvalno.value
-        cboelbow.Text = ControlContext.elbowno.value
-        cbogvalve.Text = ControlContext.gatvalno.value
-        cbostee.Text = ControlContext.strteeno.value
+        cbobtee.Value = ControlContext.brchteeno.value
+        cbobvalve.Value = ControlContext.butvalno.value
+        cboelbow.Value = ControlContext.elbowno.value
+        cbogvalve.Value = ControlContext.gatvalno.value
+        cbostee.Value = ControlContext.strteeno.value
         '***Update Miscellaneous Data***
         txtMisc.Text = ControlContext.ldiam.value
         If ControlContext.FitCalc.value = "Yes" Then

@@ -181,6 +181,15 @@ Public Module Harness
     End Sub
 
     ''' <summary>
+    ''' A click on the up arrow of the box's spinner.
+    ''' </summary>
+    Public Sub ClickUpArrow(ByVal box As NumericUpDown)
+        Reach(box)
+        Dim spinner As Control = box.Controls.Cast(Of Control)().Single(Function(c) Not TypeOf c Is TextBox)
+        Press(spinner, New Drawing.Point(spinner.Width \ 2, spinner.Height \ 4))
+    End Sub
+
+    ''' <summary>
     ''' A press and release of the mouse button at that point of the control.
     ''' </summary>
     Public Sub Press(ByVal target As Control, ByVal at As Drawing.Point, Optional ByVal button As MouseButtons = MouseButtons.Left)

@@ -123,9 +123,9 @@ Public Class PipeConf3Tests
         Assert.Equal("Yes", block.pint(1).propuser_Vapvisc.value)
         Click(form.ChkPFReffect)
         Assert.Equal("Yes", block.pcdp(1).PFReffect.value)
-        form.cbobtee.Value = 3
-        form.cbostee.Value = 2
-        Assert.Equal({3.0, 2.0}, {block.brchteeno.value, block.strteeno.value})
+        ClickUpArrow(form.cbobtee)
+        ClickUpArrow(form.cbostee)
+        Assert.Equal({2.0, 1.0}, {block.brchteeno.value, block.strteeno.value})
         Click(form.optscrewed)
         Assert.Equal("Screwed", block.Fitconnect.value)
         form.sstabconfigure.SelectedIndex = 2

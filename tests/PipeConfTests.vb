@@ -33,14 +33,18 @@ Public Class PipeConfTests
 
     <Fact>
     Public Sub OptionCombosWriteTheBlockAndTabPage4FollowsTheMethod()
+        block.pipmeth.value = "Const-dp-dl"
         Dim form = OpenForm()
-        form.cboPipMeth.SelectedItem = "Const-dp-dl"
-        Assert.Equal("Const-dp-dl", block.pipmeth.value)
         Assert.DoesNotContain(form._sstabconfigure_TabPage4, form.sstabconfigure.TabPages.Cast(Of TabPage))
         Assert.False(form.Txtnpts.Enabled)
         Assert.True(form.ChkPFReffect.Enabled)
         form.cboPipMeth.SelectedItem = "Integrate"
+        Assert.Equal("Integrate", block.pipmeth.value)
         Assert.Same(form._sstabconfigure_TabPage4, form.sstabconfigure.TabPages(4))
+        Click(form.chkLiqVisc)
+        Type(form.txtVisA, "2.5" & vbCr)
+        Assert.Equal(2.5, block.pint(1).viscA.value)
+        form.sstabconfigure.SelectedIndex = 0
         form.cbomomcalc.SelectedItem = "Separated"
         Assert.Equal("Separated", block.momcalc.value)
         Assert.True(form.cbohldtyp.Enabled)
@@ -145,12 +149,10 @@ Public Class PipeConfTests
     <Fact>
     Public Sub FittingCountsAndConnection()
         Dim form = OpenForm()
-        form.cbobtee.Value = 3
-        form.cboelbow.Value = 4
-        Assert.Equal({3.0, 4.0}, {block.brchteeno.value, block.elbowno.value})
-        form.cbogvalve.Text = "5"
-        Dim enter As New KeyPressEventArgs(vbCr)
-        form.GetType().GetMethod("cbogvalve_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form.cbogvalve, enter})
+        ClickUpArrow(form.cbobtee)
+        ClickUpArrow(form.cboelbow)
+        Assert.Equal({2.0, 3.0}, {block.brchteeno.value, block.elbowno.value})
+        Type(form.cbogvalve.Controls.OfType(Of TextBox).Single(), "5" & vbCr)
         Assert.Equal(5.0, block.gatvalno.value)
         Click(form.optscrewed)
         Assert.Equal("Screwed", block.Fitconnect.value)

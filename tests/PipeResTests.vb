@@ -95,9 +95,11 @@ Public Class PipeResTests
 
         Dim liquid As SimDocument = Load("pipe.sim")
         CObj(liquid.Block).ValidPhases.value = "Liquid-Only"
-        CObj(liquid.Block).momcalc.value = "Homogeneous"
         form = Harness.Open(liquid, "ADPChangers38_0.PipeRes")
+        Assert.Equal({"Variables", "Velocity"}, Captions(form.UltraGrid_Velocity))
+        Assert.Equal({"m/s", "5.00"}, {form.UltraGrid_Velocity.Rows(0).Cells(1).Text, form.UltraGrid_Velocity.Rows(1).Cells(1).Text})
         Assert.Equal({"Variables", "Mixed Density", "Liquid Viscosity", "Surface Tension"}, Captions(form.UltraGrid_Properties))
+        Assert.Equal("0.5500", form.UltraGrid_Properties.Rows(1).Cells(2).Text)
     End Sub
 
 End Class
