@@ -111,6 +111,8 @@ Public Class PipeConfTests
         Type(form.Txtnpts, "8")
         Leave(form.Txtnpts)
         Assert.Equal(8.0, block.NPTS.value)
+        Dim results As ADPChangers.PipeRes = Harness.Open(document, "ADPChangers38_0.PipeRes")
+        Assert.Equal(10, results.UltraGrid_General.Rows.Count)
         Type(form.txtMisc, "2.5")
         Leave(form.txtMisc)
         Assert.Equal(2.5, block.ldiam.value)

@@ -7,6 +7,9 @@
 '   Pipe1.pipmeth | Integrate | | | Integrate;Const-dp-dl   a selector and its choices
 '   Pipe1.ComponentList.Components | WATER;METHANE          the components of a component list
 ' Lines starting with # are comments. Saving writes the same lines with the values as they are now.
+' Setting a block's NPTS sizes its arrays over the points to match, as the host does.
+Imports System.Text.RegularExpressions
+
 Public Class SimDocument
 
     Public ReadOnly Property Application As New HostApplication
@@ -61,25 +64,77 @@ Public Class SimDocument
 
     Private Sub ReadVariable(ByVal fields() As String)
         Dim segments As List(Of String) = Model.SplitPath(fields(0)).ToList()
-        Dim holder As Model = Flowsheet.Blocks(segments(0))
-        For Each segment As String In segments.Skip(1).Take(segments.Count - 2)
-            Dim inner As Object = Nothing
-            If Not holder.Members.TryGetValue(segment, inner) Then
-                inner = New Model(segment, segment)
-                holder.Members(segment) = inner
-            End If
-            If TypeOf inner Is Variable AndAlso segments.Last().Equals("Components", StringComparison.OrdinalIgnoreCase) Then
-                DirectCast(inner, Variable).Components = fields(1).Split(";"c).ToList()
-                lines.Add(fields)
-                Return
-            End If
-            holder = DirectCast(inner, Model)
-        Next
+        Dim parent As Object = Holder(segments.Take(segments.Count - 1))
+        If TypeOf parent Is Variable AndAlso segments.Last().Equals("Components", StringComparison.OrdinalIgnoreCase) Then
+            DirectCast(parent, Variable).Components = fields(1).Split(";"c).ToList()
+            lines.Add(fields)
+            Return
+        End If
         Dim field = Function(i As Integer) If(fields.Length > i, fields(i), "")
         Dim choices = If(field(4) = "", New String() {}, field(4).Split(";"c))
         Dim newVariable As New Variable(field(1), field(2), field(3), choices)
-        holder.Members(segments.Last()) = newVariable
+        DirectCast(parent, Model).Members(segments.Last()) = newVariable
         lines.Add(Tuple.Create(fields(0), newVariable))
+        If segments.Count = 2 AndAlso segments(1).Equals("NPTS", StringComparison.OrdinalIgnoreCase) Then
+            Dim points As Integer = CInt(newVariable.value)
+            AddHandler newVariable.ValueChanged,
+                Sub()
+                    SizePointArrays(segments(0), points, CInt(newVariable.value))
+                    points = CInt(newVariable.value)
+                End Sub
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The model or variable at those segments of a path; the models on the way are made as needed.
+    ''' </summary>
+    Private Function Holder(ByVal segments As IEnumerable(Of String)) As Object
+        Dim found As Object = Flowsheet.Blocks(segments.First())
+        For Each segment As String In segments.Skip(1)
+            Dim outer As Model = DirectCast(found, Model)
+            If Not outer.Members.TryGetValue(segment, found) Then
+                found = New Model(segment, segment)
+                outer.Members(segment) = found
+            End If
+        Next
+        Return found
+    End Function
+
+    ''' <summary>
+    ''' Sizes the block's arrays over its points to elements 0 to points, as the host does when NPTS
+    ''' changes. An array is a member numbered from 0 to the old NPTS, such as p_(0) to p_(4); a new
+    ''' element starts as a copy of the last one, in its units, and elements past the new end go.
+    ''' </summary>
+    Private Sub SizePointArrays(ByVal blockName As String, ByVal oldPoints As Integer, ByVal points As Integer)
+        Dim numbered = (From line In lines.OfType(Of Tuple(Of String, Variable))()
+                        Let segments = Model.SplitPath(line.Item1).ToList()
+                        Where segments(0).Equals(blockName, StringComparison.OrdinalIgnoreCase)
+                        From position In Enumerable.Range(1, segments.Count - 1)
+                        Let number = Regex.Match(segments(position), "^(\w+)\((\d+)\)$")
+                        Where number.Success
+                        Select line, segments, position, Index = CInt(number.Groups(2).Value),
+                               Array = String.Join(".", segments.Take(position)) & "." & number.Groups(1).Value).ToList()
+        Dim elements = numbered.GroupBy(Function(n) n.Array).
+            Where(Function(array) array.Min(Function(n) n.Index) = 0 AndAlso array.Max(Function(n) n.Index) = oldPoints).
+            SelectMany(Function(array) array).ToList()
+        For Each gone In elements.Where(Function(n) n.Index > points)
+            lines.Remove(gone.Line)
+            DirectCast(Holder(gone.Segments.Take(gone.Position)), Model).Members.Remove(gone.Segments(gone.Position))
+        Next
+        For Each array In elements.Where(Function(n) n.Index = oldPoints).GroupBy(Function(n) n.Array)
+            Dim at As Integer = lines.IndexOf(array.Last().Line) + 1
+            For point As Integer = oldPoints + 1 To points
+                For Each last In array
+                    Dim segments As New List(Of String)(last.Segments)
+                    segments(last.Position) = Regex.Replace(segments(last.Position), "\(\d+\)$", "(" & point & ")")
+                    Dim source As Variable = last.Line.Item2
+                    Dim copy As New Variable(source.ToText(), source.Units, source.spec, source.Choices)
+                    DirectCast(Holder(segments.Take(segments.Count - 1)), Model).Members(segments.Last()) = copy
+                    lines.Insert(at, Tuple.Create(String.Join(".", segments), copy))
+                    at += 1
+                Next
+            Next
+        Next
     End Sub
 
     Public Sub Save(ByVal path As String)

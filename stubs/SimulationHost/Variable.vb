@@ -10,6 +10,7 @@ Public Class Variable
     Private ReadOnly documentSpec As String
 
     Public Property spec As String
+    Public Event ValueChanged As EventHandler
     Public ReadOnly Property Choices As New List(Of String)
     ''' <summary>
     ''' The components of a component list.
@@ -52,6 +53,7 @@ Public Class Variable
             Else
                 text = CStr(newValue)
             End If
+            RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Set
     End Property
 
