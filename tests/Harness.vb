@@ -62,12 +62,19 @@ Public Module Harness
     End Sub
 
     ''' <summary>
+    ''' Puts the focus in the box, on its tab.
+    ''' </summary>
+    Private Sub Focus(ByVal box As Control)
+        Reach(box)
+        Assert.True(box.Focus(), box.Name & " takes the focus")
+    End Sub
+
+    ''' <summary>
     ''' Clicks into the box, selects what it holds and types over it; a key that the box's handler
     ''' refuses is not written.
     ''' </summary>
     Public Sub Type(ByVal box As TextBox, ByVal keys As String)
-        Reach(box)
-        Assert.True(box.Focus(), box.Name & " takes the focus")
+        Focus(box)
         box.SelectAll()
         For Each key As Char In keys
             Deliver(box, &H102, AscW(key))
@@ -78,8 +85,7 @@ Public Module Harness
     ''' Moves the focus out of the box to the next control, as Tab does.
     ''' </summary>
     Public Sub Leave(ByVal box As Control)
-        Reach(box)
-        Assert.True(box.Focus(), box.Name & " takes the focus")
+        Focus(box)
         box.FindForm().SelectNextControl(box, True, True, True, True)
         Assert.False(box.Focused)
     End Sub
@@ -205,6 +211,13 @@ Public Module Harness
     Public Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer, Optional ByVal button As MouseButtons = MouseButtons.Left)
         Dim cell As Drawing.Rectangle = grid.GetCellDisplayRectangle(column, row, False)
         Press(grid, New Drawing.Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2), button)
+    End Sub
+
+    ''' <summary>
+    ''' The timer's interval passes.
+    ''' </summary>
+    Public Sub Tick(ByVal timer As Timer)
+        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
     End Sub
 
     Public Function Captions(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid) As String()

@@ -106,7 +106,7 @@ Public Class PipeConf3Tests
         Leave(form.Txtnpts)
         Assert.Equal(8.0, block.NPTS.value)
         Assert.Equal(0.125, block.pint(1).XLen.SpacingPreference.value)
-        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(results.tmrResult, {EventArgs.Empty})
+        Tick(results.tmrResult)
         Assert.Equal({"7", "Outlet"}, results.UltraGrid_General.Rows.Skip(8).Select(Function(r) r.Cells(0).Text))
         Assert.Equal("9.000", results.UltraGrid_General.Rows(9).Cells(1).Text)
         form.cboruffuom.SelectedItem = "in"

@@ -66,7 +66,7 @@ Public Class PipeRes3Tests
         Dim form = OpenForm()
         Pick(form.UltraGrid_General, 0, 1, "psi")
         Assert.Equal("145.038", form.UltraGrid_General.Rows(1).Cells(1).Text)
-        GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.tmrResult, {EventArgs.Empty})
+        Tick(form.tmrResult)
         Assert.Equal({"psi", "145.038"}, {form.UltraGrid_General.Rows(0).Cells(1).Text, form.UltraGrid_General.Rows(1).Cells(1).Text})
     End Sub
 
