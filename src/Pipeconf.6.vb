@@ -24,8 +24,8 @@ Partial Public Class Pipeconf
         b = ControlContext.pipmeth.value = "Integrate"
         o = ControlContext.pipmeth.value
         ' pipesub must be set here, before the page handling below, because the Sizing and
-        ' Viscosity pages read units and values through it. For an unknown method pipesub is not
-        ' reassigned and keeps whatever it held before.
+        ' Viscosity pages read units and values through it. An unknown method is reported and the
+        ' pages are left as they are.
         Select Case o
             Case "Integrate"
                 ' The Heat page (TabPage4) is shown only for "Integrate" and hidden for
@@ -39,7 +39,7 @@ Partial Public Class Pipeconf
                 pipesub_str = "pcdp(1)"
             Case Else
                 VBUtils_class.ADMsgBox("Unknown pipe model: " + ControlContext.pipmeth.value)
-                Stop
+                Exit Sub
         End Select
 
         ' Case values are zero-based while page names are one-based, so Case 3 is TabPage4 (Heat).

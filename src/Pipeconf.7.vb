@@ -56,7 +56,7 @@ Partial Public Class Pipeconf
     Private Sub txtVisA_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtVisA.KeyPress
         ' The variable path is built as pipesub_str plus a member suffix, so pipesub_str must name
         ' the sub-model before these viscosity handlers run.
-        Utils.Numbox_key(txtVisA, ControlContext.Resolve(pipesub_str & ".viscA"), e, " t'x't")
+        Utils.Numbox_key(txtVisA, ControlContext.Resolve(pipesub_str & ".viscA"), e, " Current Units")
     End Sub
     Private Sub txtVisA_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVisA.LostFocus
         Utils.Numbox_CheckandSet(txtVisA, ControlContext.Resolve(pipesub_str & ".viscA")," Current Units")

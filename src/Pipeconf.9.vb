@@ -88,12 +88,13 @@ Partial Public Class Pipeconf
 
 
                 .Rows(j).Cells(1).Style = ColumnStyle.Default
-                ' Each duty is read in the unit currently selected in row 0.
+                ' Each duty is read in the unit currently selected in row 0, and that unit is
+                ' stored on the point, so a rebuild of the grid starts from it.
                 .Rows(j).Cells(1).Value = Utils.FormatAsString(pipesub.qr_(j - 1).value(
                                             .Rows(0).Cells(1).Text), Utils.numform)
                 .Rows(j).Cells(1).Activation = Activation.NoEdit
                 .Rows(j).Cells(1).Appearance.TextHAlign = HAlign.Center
-                pipesub.qr_(j - 1).Units(.Rows(0).Cells(1).Value) = .Rows(j).Cells(1).Value
+                pipesub.qr_(j - 1).Units = .Rows(0).Cells(1).Text
 
             Next
 

@@ -91,7 +91,7 @@ Partial Public Class Pipeconf
                 pipesub_str = "pcdp(1)"
             Case Else
                 VBUtils_class.ADMsgBox("Unknown pipe model: " + ControlContext.pipmeth.value, MsgBoxStyle.Information)
-                Diagnostics.Debugger.Break()
+                Exit Sub
         End Select
         Utils.MyTab = sstabconfigure
 

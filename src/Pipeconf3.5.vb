@@ -33,10 +33,10 @@ Partial Public Class Pipeconf3
                 pipesub = ControlContext.pcdp(1)
                 pipesub_str = "pcdp(1)"
             Case Else
-                ' Any other method value is reported and then reaches Stop. In that case pipesub
-                ' and pipesub_str are not reassigned.
+                ' Any other method value is reported and the pages are left as they are. In that
+                ' case pipesub and pipesub_str are not reassigned.
                 VBUtils_class.ADMsgBox("Unknown pipe model: " + ControlContext.pipmeth.value, MsgBoxStyle.Information)
-                Stop
+                Exit Sub
         End Select
 
         ' The index comes from Utils.MyTab. Each case sets only the controls on that page.

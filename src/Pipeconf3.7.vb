@@ -146,7 +146,7 @@ Partial Public Class Pipeconf3
                 pipesub_str = "pcdp(1)"
             Case Else
                 VBUtils_class.ADMsgBox("Unknown pipe model: " + ControlContext.pipmeth.value, vbInformation)
-                Stop
+                Exit Sub
         End Select
 
 		Utils.MyTab = sstabconfigure

@@ -10,8 +10,8 @@ Partial Public Class Pipeconf
 
 	''' <summary>
 	''' Runs the staged start-up of this pipe. It only works for the "Integrate" method and for a
-	''' square simulation. Every failure after the specs change passes through the labels at the
-	''' end, so Init and the specs are put back.
+	''' square simulation. Every failure after the momentum switch passes through the labels at the
+	''' end, so the momentum method, Init and the specs are put back.
 	''' </summary>
 	Private Sub cmdinitial_Click() Handles cmdInitial.Click
 		On Error GoTo cmdinitial_Error
@@ -77,7 +77,8 @@ Partial Public Class Pipeconf
                 lblrunstat.Refresh()
                 If cboMomCalc.Text = "Two Phase" Then
                     ' Two-phase start-up runs all four stages as Homogeneous first. The two-phase
-                    ' seeding after stage 4 builds on that solution.
+                    ' seeding after stage 4 builds on that solution, and an initialization that
+                    ' ends before it puts Two Phase back at cmdinitial_Reset.
                     ControlContext.momcalc.value = "Homogeneous"
                     System.Windows.Forms.Application.DoEvents()
                     onephase = False
@@ -132,8 +133,8 @@ Partial Public Class Pipeconf
                             Case Else
                         End Select
                     Loop Until vObj Or i = 100
-                    ' When no suitable block is found, the user picks one. Cancel returns before
-                    ' any spec is changed.
+                    ' When no suitable block is found, the user picks one. Cancel ends the run
+                    ' before any spec is changed.
                     If vObj = False Then
                         ' ask user for block name ....
                         frm.ControlContext = ControlContext
@@ -141,7 +142,7 @@ Partial Public Class Pipeconf
                         If frm.bCancel Then
                             lblrunstat.Text = "Unable to locate upstream block for initialization"
                             lblrunstat.ForeColor = Color.Red
-                            Return
+                            GoTo cmdinitial_Reset
                         Else
                             blk = frm.Block
                             vObj = True
@@ -149,7 +150,7 @@ Partial Public Class Pipeconf
                     End If
                     If i = 100 And vObj = False Then
                         VBUtils_class.ADMsgBox("Unknown FLOWSHEET structure", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
-                        Exit Sub
+                        GoTo cmdinitial_Reset
                     End If
                     ' Pick the flash object to copy from. ct is True when the source is
                     ' three-phase. If ValidPhases matches neither text, flashS2 stays Nothing and
@@ -275,7 +276,7 @@ Partial Public Class Pipeconf
                     ans = VBUtils_class.ADMsgBox("Warning: Block is not last in line." & Chr(13) & "Simulation may become singular." & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo)
                     If ans = MsgBoxResult.No Then
                         lblrunstat.Text = ""
-                        Exit Sub
+                        GoTo cmdinitial_Reset
                     End If
                 End If
 
@@ -310,14 +311,14 @@ Partial Public Class Pipeconf
                     If LCase(blk.TypeName) = "materialstream" Or LCase(blk.TypeName) = "polymerstream" Then
                         lblrunstat.Text = "Failed to locate flowsheet outlet stream in current hierarchy"
                         lblrunstat.ForeColor = Color.Red
-                        Exit Sub
+                        GoTo cmdinitial_Reset
                     End If
                     i = i + 1
                 Loop Until i = 100
 
                 If i = 100 Then
                     VBUtils_class.ADMsgBox("Unknown FLOWSHEET structure", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
-                    Exit Sub
+                    GoTo cmdinitial_Reset
                 End If
 
                 ' Choose which inlet variable to fix. A feed stream fixes its flow in its
@@ -571,6 +572,8 @@ cmdinitial_Exit:
 
 cmdinitial_Reset:
 
+        ' A two-phase pipe that stopped before its seeding run gets Two Phase back.
+        If cboMomCalc.Text = "Two Phase" Then ControlContext.momcalc.value = "Two Phase"
         ' upspec and dnspec are Nothing when the failure came before the specs were assigned.
         If Not upspec Is Nothing And Not dnspec Is Nothing Then
             upspec.Reset("spec")

@@ -9,8 +9,15 @@ Imports SimulationHost
 ''' </summary>
 Public Module Harness
 
-    Public Function Load(ByVal name As String) As SimDocument
-        Return SimDocument.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", name))
+    ''' <summary>
+    ''' The document of that name, each line that equals changes(i) replaced by changes(i + 1).
+    ''' </summary>
+    Public Function Load(ByVal name As String, ParamArray changes() As String) As SimDocument
+        Dim lines = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", name)).ToList()
+        For i As Integer = 0 To changes.Length - 1 Step 2
+            lines = lines.Select(Function(l) If(l = changes(i), changes(i + 1), l)).ToList()
+        Next
+        Return SimDocument.Parse(lines)
     End Function
 
     ''' <summary>

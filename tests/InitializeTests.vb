@@ -3,11 +3,7 @@ Imports SimulationHost
 Public Class InitializeTests
 
     Private Shared Function Document(ParamArray changes() As String) As SimDocument
-        Dim lines = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "pipe.sim")).ToList()
-        For i As Integer = 0 To changes.Length - 1 Step 2
-            lines = lines.Select(Function(l) If(l = changes(i), changes(i + 1), l)).ToList()
-        Next
-        Return SimDocument.Parse(lines)
+        Return Load("pipe.sim", changes)
     End Function
 
     Private Shared Function Initialize(ByVal form As ADPChangers.Pipeconf, ByVal answer As Func(Of Form, DialogResult), ByRef output As String) As List(Of String)
@@ -77,6 +73,7 @@ Public Class InitializeTests
                                        End Function, output)
         Assert.Equal({"Pipe Initialization"}, dialogs)
         Assert.Equal("Unable to locate upstream block for initialization", form.lblrunstat.Text)
+        Assert.Equal("Two Phase", CObj(doc.Block).momcalc.value)
 
         doc = Document("stream | S3 | MaterialStream | Pipe1 | -", "stream | S3 | MaterialStream | Pipe1 | Flash1")
         form = Open(doc, "ADPChangers38_0.PipeConf")
@@ -85,6 +82,7 @@ Public Class InitializeTests
         Assert.Equal("", form.lblrunstat.Text)
         Assert.Equal(0, doc.Application.Simulation.Runs)
         Assert.Equal("Free", doc.Flowsheet.Resolve("S2.F").spec)
+        Assert.Equal("Two Phase", CObj(doc.Block).momcalc.value)
 
         doc = Document("simulation | Successful | 1", "simulation | Successful | 0")
         form = Open(doc, "ADPChangers38_0.PipeConf")
@@ -93,6 +91,7 @@ Public Class InitializeTests
         Assert.Equal("Initialization run failed at stage1", form.lblrunstat.Text)
         Assert.Contains("Initialization run failed at stage1", output)
         Assert.Equal("No", CObj(doc.Block).Init.value)
+        Assert.Equal("Two Phase", CObj(doc.Block).momcalc.value)
         Assert.Equal("Free", doc.Flowsheet.Resolve("S2.F").spec)
         Assert.Equal("Fixed", doc.Flowsheet.Resolve("S3.p").spec)
     End Sub

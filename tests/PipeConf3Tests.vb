@@ -20,6 +20,12 @@ Public Class PipeConf3Tests
         Assert.Equal({"Separated", "Dynamic", "UBFD2", "Thermal"}, {form.cboflowtyp.Text, form.cbomomtype.Text, form.cboDiscMeth.Text, form.cboHeatOpt.Text})
         Assert.Equal(0, form.sstabconfigure.SelectedIndex)
         Assert.False(form.chkPackedBed.Checked)
+
+        Dim other = Load("pipe3.sim", "Pipe3.pipmeth | Integrate | | | Integrate;Const-dp-dl", "Pipe3.pipmeth | Other | | | Integrate;Const-dp-dl;Other")
+        Assert.Contains("Unknown pipe model: Other", Answering(Sub() form = Harness.Open(other, "ADPChangers38_0.PipeConf3"), Function(d) DialogResult.OK))
+        Dim sizing As Drawing.Rectangle = form.sstabconfigure.GetTabRect(1)
+        Assert.Equal({"Unknown pipe model: Other"}, Answering(Sub() Press(form.sstabconfigure, New Drawing.Point(sizing.X + sizing.Width \ 2, sizing.Y + sizing.Height \ 2)), Function(d) DialogResult.OK))
+        Assert.Equal(1, form.sstabconfigure.SelectedIndex)
     End Sub
 
     <Fact>

@@ -21,6 +21,12 @@ Public Class PipeConfTests
         Assert.Equal("Two Phase", form.cbomomcalc.Text)
         Assert.Equal({"Adiabatic", "Thermal"}, form.cbohtopt.Items.Cast(Of String))
         Assert.Equal(0, form.sstabconfigure.SelectedIndex)
+
+        Dim other = Load("pipe.sim", "Pipe1.pipmeth | Integrate | | | Integrate;Const-dp-dl", "Pipe1.pipmeth | Other | | | Integrate;Const-dp-dl;Other")
+        Assert.Contains("Unknown pipe model: Other", Answering(Sub() form = Harness.Open(other, "ADPChangers38_0.PipeConf"), Function(d) DialogResult.OK))
+        Dim sizing As Drawing.Rectangle = form.sstabconfigure.GetTabRect(1)
+        Assert.Equal({"Unknown pipe model: Other"}, Answering(Sub() Press(form.sstabconfigure, New Drawing.Point(sizing.X + sizing.Width \ 2, sizing.Y + sizing.Height \ 2)), Function(d) DialogResult.OK))
+        Assert.Equal(1, form.sstabconfigure.SelectedIndex)
     End Sub
 
     <Fact>
@@ -180,6 +186,7 @@ Public Class PipeConfTests
         Assert.Equal("1.5", form.grdQr.Rows(3).Cells(1).Text)
         Pick(form.grdQr, 0, 1, "W")
         Assert.Equal("1500.0", form.grdQr.Rows(3).Cells(1).Text)
+        Assert.Equal("W", block.pint(1).qr_(2).Units)
     End Sub
 
     <Fact>
