@@ -20,6 +20,7 @@ Imports Infragistics.Win.UltraWinDataSource
     Dim vaponly As Boolean
     Dim liqonly As Boolean
     Dim UpdateFlag As Boolean = False
+    Dim sLayout As String
     Dim ultraDataSource_General As New Infragistics.Win.UltraWinDataSource.UltraDataSource()
     Dim ultraDataSource_Velocity As New Infragistics.Win.UltraWinDataSource.UltraDataSource()
     Dim ultraDataSource_Properties As New Infragistics.Win.UltraWinDataSource.UltraDataSource()
@@ -142,6 +143,10 @@ Imports Infragistics.Win.UltraWinDataSource
             ' Exact string comparison. Any other momentum method counts as non-homogeneous, which
             ' shows the Slip tab.
             homo = ControlContext.momcalc.value.Equals("Homogeneous")
+            ' A new point count, phase setting or momentum method needs other rows and columns, so
+            ' the grids are built again as on the first pass.
+            If sLayout <> iNumPoints & twophase & vaponly & liqonly & homo Then UpdateFlag = False
+            sLayout = iNumPoints & twophase & vaponly & liqonly & homo
 
             ' A homogeneous model removes the Slip tab. Otherwise the tab is put back at position
             ' 2, between Velocity and Properties.
@@ -159,8 +164,7 @@ Imports Infragistics.Win.UltraWinDataSource
 
 
             ' The first Integrate pass builds columns, captions and unit pickers. Later passes
-            ' only rebind values, so they fill the column set chosen on the first pass from the
-            ' phase flags and momcalc.
+            ' with the same layout only rebind values.
             If UpdateFlag Then
                 Bind_General()
                 Bind_Properties()

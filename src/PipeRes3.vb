@@ -30,8 +30,8 @@ Public Class PipeRes3
             Exit Sub
         End If
         If Not ControlContext.GetPath = "" Then
-            ' From here on, any error is skipped and execution resumes at the next statement. That
-            ' includes errors thrown inside UpdateValue and the table builders it calls.
+            ' From here on, any error is skipped and execution resumes at the next statement.
+            ' UpdateValue drops the errors of the table builders it calls itself.
             On Error Resume Next
             Utils = New DynamicsShared.VBUtils_class
             Utils.ControlContext = Me.ControlContext
@@ -614,9 +614,12 @@ Public Class PipeRes3
     ''' <summary>
     ''' This is also the first refresh, called from UserControl_Show. tmrResult is not enabled in
     ''' the designer, so this call is what starts the 5 s cycle. Stopping before the rebuild and
-    ''' starting after it makes the next tick fall 5 s after the rebuild ends.
+    ''' starting after it makes the next tick fall 5 s after the rebuild ends. An error in the
+    ''' rebuild is dropped, as in UserControl_Show, so the timer still starts and the next tick
+    ''' builds the tables again.
     ''' </summary>
     Private Sub UpdateValue() Handles tmrResult.Tick
+        On Error Resume Next
         tmrResult.Stop()
         Predefine_table()
         tmrResult.Start()

@@ -87,6 +87,14 @@ Public Class PipeRes3Tests
 
         form.Hide()
         Assert.False(form.tmrResult.Enabled, "hidden")
+
+        Dim unreadable As SimDocument = Load("pipe3.sim", "Pipe3.NPTS | 4", "Pipe3.NPTS | 5")
+        form = Harness.Open(unreadable, "ADPChangers38_0.PipeRes3")
+        Tick(form.tmrResult)
+        Assert.True(form.tmrResult.Enabled, "builds failed")
+        CObj(unreadable.Block).NPTS.value = 4
+        Tick(form.tmrResult)
+        Assert.Equal("0.5500", form.UltraGrid_Properties.Rows(5).Cells(4).Text)
     End Sub
 
     <Fact>

@@ -60,6 +60,10 @@ Public Class PipeResTests
         block.pint(1).vell_(0).value("m/s") = 3
         form.OnRewindorCopyValues()
         Assert.Equal("3.00", form.UltraGrid_Velocity.Rows(1).Cells(1).Text)
+        block.NPTS.value = 6
+        document.Application.Simulation.Run(True)
+        Assert.Equal({"5", "Outlet"}, Column(form.UltraGrid_General, 0).Skip(6))
+        Assert.Equal("9.000", form.UltraGrid_General.Rows(7).Cells(1).Text)
     End Sub
 
     <Fact>
@@ -100,6 +104,14 @@ Public Class PipeResTests
         Assert.Equal({"m/s", "5.00"}, {form.UltraGrid_Velocity.Rows(0).Cells(1).Text, form.UltraGrid_Velocity.Rows(1).Cells(1).Text})
         Assert.Equal({"Variables", "Mixed Density", "Liquid Viscosity", "Surface Tension"}, Captions(form.UltraGrid_Properties))
         Assert.Equal("0.5500", form.UltraGrid_Properties.Rows(1).Cells(2).Text)
+
+        Dim homogeneous As SimDocument = Load("pipe.sim")
+        CObj(homogeneous.Block).momcalc.value = "Homogeneous"
+        form = Harness.Open(homogeneous, "ADPChangers38_0.PipeRes")
+        CObj(homogeneous.Block).momcalc.value = "Separated"
+        homogeneous.Application.Simulation.Run(True)
+        Assert.Equal({"Variables", "Liquid Velocity", "Vapor Velocity"}, Captions(form.UltraGrid_Velocity))
+        Assert.Equal("1.5000", form.UltraGrid_Slip.Rows(1).Cells(3).Text)
     End Sub
 
 End Class
