@@ -516,10 +516,10 @@ Partial Public Class Pipeconf
                     ' Both phases start at the homogeneous velocity with no slip. Flow F is split
                     ' by VFrac.
                     For i = 0 To nvpts
-                        pipesub.velv_(i).value = LLvel(i + 1)
-                        pipesub.vell_(i).value = LLvel(i + 1)
-                        pipesub.Fv_(i).value = pipesub.F_(i).value * VFrac(i + 1)
-                        pipesub.Fl_(i).value = pipesub.F_(i).value * (1 - VFrac(i + 1))
+                        pipesub.velv_(i).value(pipesub.vel_(i).Units) = LLvel(i + 1)
+                        pipesub.vell_(i).value(pipesub.vel_(i).Units) = LLvel(i + 1)
+                        pipesub.Fv_(i).value(pipesub.F_(i).Units) = pipesub.F_(i).value * VFrac(i + 1)
+                        pipesub.Fl_(i).value(pipesub.F_(i).Units) = pipesub.F_(i).value * (1 - VFrac(i + 1))
                     Next i
 
                     For i = 1 To nvpts - 1
@@ -527,8 +527,8 @@ Partial Public Class Pipeconf
                         ' to point i because of the shift.
                         pipesub.momv_(i).value = LLmom(i) * SLrat(i + 1)
                         pipesub.moml_(i).value = LLmom(i) * (1 - SLrat(i + 1))
-                        pipesub.mv_(i).value = pipesub.M_(i).value * VFrac(i + 1)
-                        pipesub.ml_(i).value = pipesub.M_(i).value * (1 - VFrac(i + 1))
+                        pipesub.mv_(i).value(pipesub.M_(i).Units) = pipesub.M_(i).value * VFrac(i + 1)
+                        pipesub.ml_(i).value(pipesub.M_(i).Units) = pipesub.M_(i).value * (1 - VFrac(i + 1))
                     Next i
 
                     lblrunstat.Text = "Running... (Two Phase)"

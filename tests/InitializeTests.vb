@@ -15,7 +15,10 @@ Public Class InitializeTests
     <Fact>
     Public Sub StagedRunSeedsTheTwoPhasePipeAndResetsTheSpecs()
         Dim doc = Document("Flash1.pflash2_instant(1).T | 55 | C", "Flash1.pflash2_instant(1).T | 328.15 | K",
-                          "Flash1.pflash2_instant(1).P | 10.5 | bar", "Flash1.pflash2_instant(1).P | 1050 | kPa")
+                          "Flash1.pflash2_instant(1).P | 10.5 | bar", "Flash1.pflash2_instant(1).P | 1050 | kPa",
+                          "Pipe1.pint(1).vell_(0) | 4.0 | m/s", "Pipe1.pint(1).vell_(0) | 4.0 | ft/s",
+                          "Pipe1.pint(1).Fv_(0) | 0.0 | kmol/hr", "Pipe1.pint(1).Fv_(0) | 0.0 | kmol/s",
+                          "Pipe1.pint(1).mv_(1) | 0.0 | kg", "Pipe1.pint(1).mv_(1) | 0.0 | lb")
         Dim block As Object = doc.Block
         Dim form As ADPChangers.Pipeconf = Open(doc, "ADPChangers38_0.PipeConf")
         Dim output As String = Nothing
@@ -37,17 +40,17 @@ Public Class InitializeTests
             Assert.Equal(55.0, CDbl(pint.pflash2_(k).T.value("C")), 6)
             Assert.Equal(10.5, CDbl(pint.pflash2_(k).P.value("bar")), 6)
             Assert.Equal(0.95, pint.pflash2_(k).y("METHANE").value)
-            Assert.Equal(pint.vel_(k).value, pint.velv_(k).value)
-            Assert.Equal(pint.vel_(k).value, pint.vell_(k).value)
-            Assert.Equal(pint.F_(k).value * pint.vf_(k).value, pint.Fv_(k).value, 9)
-            Assert.Equal(pint.F_(k).value * (1 - pint.vf_(k).value), pint.Fl_(k).value, 9)
+            Assert.Equal(pint.vel_(k).value("m/s"), pint.velv_(k).value("m/s"), 9)
+            Assert.Equal(pint.vel_(k).value("m/s"), pint.vell_(k).value("m/s"), 9)
+            Assert.Equal(pint.F_(k).value("kmol/s") * pint.vf_(k).value, pint.Fv_(k).value("kmol/s"), 9)
+            Assert.Equal(pint.F_(k).value("kmol/s") * (1 - pint.vf_(k).value), pint.Fl_(k).value("kmol/s"), 9)
         Next
         For i As Integer = 1 To 3
             Dim massShare As Double = pint.vf_(i).value * pint.mwv_(i).value / pint.mw_(i).value
             Assert.Equal(pint.mom_(i).value * massShare, pint.momv_(i).value, 9)
             Assert.Equal(pint.mom_(i).value * (1 - massShare), pint.moml_(i).value, 9)
-            Assert.Equal(pint.M_(i).value * pint.vf_(i).value, pint.mv_(i).value, 9)
-            Assert.Equal(pint.M_(i).value * (1 - pint.vf_(i).value), pint.ml_(i).value, 9)
+            Assert.Equal(pint.M_(i).value("kg") * pint.vf_(i).value, pint.mv_(i).value("kg"), 9)
+            Assert.Equal(pint.M_(i).value("kg") * (1 - pint.vf_(i).value), pint.ml_(i).value("kg"), 9)
         Next
         Assert.Equal(0.0, pint.momv_(0).value)
     End Sub
