@@ -16,29 +16,29 @@ Partial Public Class Pipeconf
 	Private Sub cmdinitial_Click() Handles cmdInitial.Click
 		On Error GoTo cmdinitial_Error
 
-        Dim ct As Boolean
+        Dim bSourceThreePhase As Boolean
         Dim onephase As Boolean
 
-        Dim blks As Object
+        Dim streams As Object
         Dim blk As Object
-        Dim Obj As Object
-        Dim [Cobj] As Object
+        Dim stream As Object
+        Dim inletStream As Object
         Dim i As Short
-        Dim bFound As Boolean
-        Dim allow As Object
-        Dim iblk As Object
+        Dim bInletFound As Boolean
+        Dim outletStream As Object
+        Dim flowsheetOutlet As Object
         Dim ans As Short
-        Dim cpress As String
-        Dim flashS2 As Object
-        Dim vObj As Object
-        Dim flaga, allowflag As Boolean
+        Dim phases As String
+        Dim sourceFlash As Object
+        Dim bSourceFound As Boolean
+        Dim bExternalFlowsheet, bOutletFound As Boolean
         Dim upspec As Object
         Dim dnspec As Object
         Dim nnpts As Short
         Dim k As Short
-        Dim pblk As Object
-        Dim strCurFLowSheet As String
-        Dim ctstr, ctstrp As String
+        Dim parentBlock As Object
+        Dim strPath As String
+        Dim strParentPath, strBlocksPath As String
 
         Dim frm As New formUpstreamBlockName
 
@@ -52,19 +52,19 @@ Partial Public Class Pipeconf
         End If
 
         blk = ControlContext
-        strCurFLowSheet = blk.getpath
-        ctstrp = "BLOCKS(" & Chr(34) & blk.Name & Chr(34) & ")"
-        If StrComp(strCurFLowSheet, blk.Name, vbTextCompare) = 0 Then                   'Control block in current flowsheet
-            flaga = False
-        ElseIf StrComp(strCurFLowSheet, ctstrp, vbTextCompare) = 0 Then                             'Block in current flowsheet
-            flaga = False
+        strPath = blk.getpath
+        strBlocksPath = "BLOCKS(" & ControlChars.Quote & blk.Name & ControlChars.Quote & ")"
+        If StrComp(strPath, blk.Name, vbTextCompare) = 0 Then                   'Control block in current flowsheet
+            bExternalFlowsheet = False
+        ElseIf StrComp(strPath, strBlocksPath, vbTextCompare) = 0 Then                             'Block in current flowsheet
+            bExternalFlowsheet = False
         Else                                                                                     'Block in external flowsheet
-            flaga = True
-            k = InStrRev(strCurFLowSheet, ".")
+            bExternalFlowsheet = True
+            k = InStrRev(strPath, ".")
             ' k is the 1-based position of the last dot, so Substring(0, k - 1) keeps the text
             ' before it. For example, "Sub1.Pipe" gives k = 5 and "Sub1".
-            ctstr = strCurFLowSheet.Substring(0, k - 1)
-            pblk = ControlContext.ActiveDocument.Flowsheet.resolve(ctstr)
+            strParentPath = strPath.Substring(0, k - 1)
+            parentBlock = ControlContext.ActiveDocument.Flowsheet.resolve(strParentPath)
         End If
 
         Select Case cboPipMeth.Text
@@ -90,52 +90,52 @@ Partial Public Class Pipeconf
                 ' locate upstream
                 If Len(cboValidPhases.Text) > 11 Then                                        'Initialize from Lv flash
                     i = 0
-                    vObj = False
+                    bSourceFound = False
                     ' Walk upstream from this pipe, at most 100 steps. Each pass finds the stream
                     ' entering the current block and moves to the block feeding that stream.
                     Do
-                        If flaga Then
-                            blks = pblk.Streams
+                        If bExternalFlowsheet Then
+                            streams = parentBlock.Streams
                         Else
-                            blks = ControlContext.ActiveDocument.Flowsheet.Streams
+                            streams = ControlContext.ActiveDocument.Flowsheet.Streams
                         End If
-                        For Each Obj In blks                          'Get upstream stream to the pipe ...
-                            If Obj.outputConnected <> 0 Then
-                                If blk.Name = Obj.OutputblockPort.Parent.Name Then
+                        For Each stream In streams                          'Get upstream stream to the pipe ...
+                            If stream.outputConnected <> 0 Then
+                                If blk.Name = stream.OutputblockPort.Parent.Name Then
                                     Exit For
                                 End If
                             End If
                         Next
                         ' A stream with no inlet connection is a flowsheet feed. The stream itself
                         ' becomes blk, so the type selection below sees a stream type name.
-                        If Obj.inputconnected = 0 Then
+                        If stream.inputconnected = 0 Then
                             '       .... leave loop
-                            blk = Obj
+                            blk = stream
                             Exit Do     'This is a feed block so leave loop and set spec ...
                         Else
-                            blk = Obj.InputblockPort.Parent
+                            blk = stream.InputblockPort.Parent
                         End If
                         i = i + 1
 
                         Select Case LCase(blk.TypeName)
                             Case "rcstr", "rcstr2", "rcstr3", "psv", "psv2", "pipe2", "burstingdisk", "expansion", "orifice", "deltap", "tvalve", "flash2", "flash3", "mixer", "valve"    'Run flash7 (L/V + sld)
-                                cpress = blk.ValidPhases.value
+                                phases = blk.ValidPhases.value
                                 ' Stop walking upstream once a unit's ValidPhases is longer than
                                 ' 11 characters, i.e. it carries both vapour and liquid. Otherwise
                                 ' keep going upstream.
-                                vObj = (Len(cpress) > 11) Or (Len(cboValidPhases.Text) <= 11)
+                                bSourceFound = (Len(phases) > 11) Or (Len(cboValidPhases.Text) <= 11)
                             Case "radfrac"
-                                vObj = True
+                                bSourceFound = True
                             Case "materialstream", "polymerstream"
-                                ' Reaching a stream object ends the walk with vObj still False,
-                                ' which sends the user to the block picker below.
+                                ' Reaching a stream object ends the walk with bSourceFound still
+                                ' False, which sends the user to the block picker below.
                                 Exit Do                                                 'stream upstream of radfrac...senseless
                             Case Else
                         End Select
-                    Loop Until vObj Or i = 100
+                    Loop Until bSourceFound Or i = 100
                     ' When no suitable block is found, the user picks one. Cancel ends the run
                     ' before any spec is changed.
-                    If vObj = False Then
+                    If bSourceFound = False Then
                         ' ask user for block name ....
                         frm.ControlContext = ControlContext
                         frm.ShowDialog()
@@ -145,80 +145,80 @@ Partial Public Class Pipeconf
                             GoTo cmdinitial_Reset
                         Else
                             blk = frm.Block
-                            vObj = True
+                            bSourceFound = True
                         End If
                     End If
-                    If i = 100 And vObj = False Then
+                    If i = 100 And bSourceFound = False Then
                         VBUtils_class.ADMsgBox("Unknown FLOWSHEET structure", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
                         GoTo cmdinitial_Reset
                     End If
-                    ' Pick the flash object to copy from. ct is True when the source is
-                    ' three-phase. If ValidPhases matches neither text, flashS2 stays Nothing and
-                    ' ct stays False.
+                    ' Pick the flash object to copy from. bSourceThreePhase is True when the source
+                    ' is three-phase. If ValidPhases matches neither text, sourceFlash stays Nothing
+                    ' and bSourceThreePhase stays False.
                     Select Case LCase(blk.TypeName)
                         Case "rcstr", "rcstr2", "rcstr3", "materialstream", "reliefstream", "deltap", "polymerstream"    'Run flash (L/V)
                             If blk.ValidPhases.value = "Vapor-Liquid" Then
-                                flashS2 = blk.pflash2(1)
-                                ct = False
+                                sourceFlash = blk.pflash2(1)
+                                bSourceThreePhase = False
                             ElseIf blk.ValidPhases.value = "Vapor-Liquid-Liquid" Then
-                                flashS2 = blk.pflash3(1)
-                                ct = True
+                                sourceFlash = blk.pflash3(1)
+                                bSourceThreePhase = True
                             End If
                         Case "flash2", "flash3", "mixer"
                             If blk.mode.value = "Dynamic" Then
                                 If blk.ValidPhases.value = "Vapor-Liquid" Then
-                                    flashS2 = blk.pflash2_dyn(1)
-                                    ct = False
+                                    sourceFlash = blk.pflash2_dyn(1)
+                                    bSourceThreePhase = False
                                 ElseIf blk.ValidPhases.value = "Vapor-Liquid-Liquid" Then
-                                    flashS2 = blk.pflash3_dyn(1)
-                                    ct = True
+                                    sourceFlash = blk.pflash3_dyn(1)
+                                    bSourceThreePhase = True
                                 End If
                             Else
                                 If blk.ValidPhases.value = "Vapor-Liquid" Then
-                                    flashS2 = blk.pflash2_instant(1)
-                                    ct = False
+                                    sourceFlash = blk.pflash2_instant(1)
+                                    bSourceThreePhase = False
                                 ElseIf blk.ValidPhases.value = "Vapor-Liquid-Liquid" Then
-                                    flashS2 = blk.pflash3_instant(1)
-                                    ct = True
+                                    sourceFlash = blk.pflash3_instant(1)
+                                    bSourceThreePhase = True
                                 End If
                             End If
                         Case "radfrac"
                             ' With a condenser present, stage(2) is read instead of stage(1).
                             If blk.CondenserPresent.value = "Yes" Then
                                 If blk.stage(2).ValidPhases.value = "Vapor-Liquid" Then
-                                    flashS2 = blk.stage(2).pflash2(1)
-                                    ct = False
+                                    sourceFlash = blk.stage(2).pflash2(1)
+                                    bSourceThreePhase = False
                                 ElseIf blk.stage(2).ValidPhases.value = "Vapor-Liquid-Liquid" Then
-                                    flashS2 = blk.stage(2).pflash3(1)
-                                    ct = True
+                                    sourceFlash = blk.stage(2).pflash3(1)
+                                    bSourceThreePhase = True
                                 End If
                             Else
                                 If blk.stage(1).ValidPhases.value = "Vapor-Liquid" Then
-                                    flashS2 = blk.stage(1).pflash2(1)
-                                    ct = False
+                                    sourceFlash = blk.stage(1).pflash2(1)
+                                    bSourceThreePhase = False
                                 ElseIf blk.stage(1).ValidPhases.value = "Vapor-Liquid-Liquid" Then
-                                    flashS2 = blk.stage(1).pflash3(1)
-                                    ct = True
+                                    sourceFlash = blk.stage(1).pflash3(1)
+                                    bSourceThreePhase = True
                                 End If
                             End If
                         Case "psv", "psv2", "orifice", "burstingdisk", "tvalve", "expansion", "valve"
                             If blk.ValidPhases.value = "Vapor-Liquid" Then
-                                flashS2 = blk.pflash2o(1)
-                                ct = False
+                                sourceFlash = blk.pflash2o(1)
+                                bSourceThreePhase = False
                             Else
-                                flashS2 = blk.pflash3o(1)
-                                ct = True
+                                sourceFlash = blk.pflash3o(1)
+                                bSourceThreePhase = True
                             End If
                         Case "pipe2"
                             ' Use the flash at the last point (index NPTS) of the upstream pipe,
                             ' i.e. its outlet.
                             ans = Int(blk.NPTS.value)
                             If blk.ValidPhases.value = "Vapor-Liquid" Then
-                                flashS2 = blk.pint(1).pflash2_(ans)
-                                ct = False
+                                sourceFlash = blk.pint(1).pflash2_(ans)
+                                bSourceThreePhase = False
                             Else
-                                flashS2 = blk.pint(1).pflash3_(ans)
-                                ct = True
+                                sourceFlash = blk.pint(1).pflash3_(ans)
+                                bSourceThreePhase = True
                             End If
                     End Select
 
@@ -227,14 +227,14 @@ Partial Public Class Pipeconf
                         nnpts = Int(ControlContext.NPTS.value)                              '       Get spatial discretization.
                         ' The points run from 0 to NPTS inclusive, so NPTS = 10 gives 11 flash
                         ' set-ups. The third argument tells whether this pipe is three-phase, and
-                        ' ct whether the source is.
+                        ' bSourceThreePhase whether the source is.
                         For k = 0 To nnpts
-                            Utils.Init_Flash(pipesub.pflash2_(k), flashS2, False, ct)                    'and init flash spec
+                            Utils.Init_Flash(pipesub.pflash2_(k), sourceFlash, False, bSourceThreePhase)                    'and init flash spec
                         Next k
                     Else
                         nnpts = Int(ControlContext.NPTS.value)                              '       Get spatial discretization.
                         For k = 0 To nnpts
-                            Utils.Init_Flash(pipesub.pflash3_(k), flashS2, True, ct)                    'and init flash spec
+                            Utils.Init_Flash(pipesub.pflash3_(k), sourceFlash, True, bSourceThreePhase)                    'and init flash spec
                         Next k
                     End If
 
@@ -243,28 +243,28 @@ Partial Public Class Pipeconf
 
 
                 'Locate downstream stream ...
-                bFound = False
-                allowflag = False
-                If flaga Then
-                    blks = pblk.Streams
+                bInletFound = False
+                bOutletFound = False
+                If bExternalFlowsheet Then
+                    streams = parentBlock.Streams
                 Else
-                    blks = ControlContext.ActiveDocument.Flowsheet.Streams
+                    streams = ControlContext.ActiveDocument.Flowsheet.Streams
                 End If
-                For Each Obj In blks
-                    If Obj.outputConnected <> 0 Then
-                        If ControlContext.Name = Obj.OutputblockPort.Parent.Name Then
-                            [Cobj] = Obj
-                            bFound = True
-                            If allowflag Then
+                For Each stream In streams
+                    If stream.outputConnected <> 0 Then
+                        If ControlContext.Name = stream.OutputblockPort.Parent.Name Then
+                            inletStream = stream
+                            bInletFound = True
+                            If bOutletFound Then
                                 Exit For
                             End If
                         End If
                     End If
-                    If Obj.inputconnected <> 0 Then
-                        If ControlContext.Name = Obj.InputblockPort.Parent.Name Then
-                            allow = Obj
-                            allowflag = True
-                            If bFound Then
+                    If stream.inputconnected <> 0 Then
+                        If ControlContext.Name = stream.InputblockPort.Parent.Name Then
+                            outletStream = stream
+                            bOutletFound = True
+                            If bInletFound Then
                                 Exit For
                             End If
                         End If
@@ -272,8 +272,8 @@ Partial Public Class Pipeconf
                 Next
                 ' An outlet stream that feeds another block means the pipe is not last in line.
                 ' The user may stop here, before any spec changes.
-                If allow.outputConnected Then ' Downstream unit operation
-                    ans = VBUtils_class.ADMsgBox("Warning: Block is not last in line." & Chr(13) & "Simulation may become singular." & Chr(13) & "Continue with run?", MsgBoxStyle.YesNo)
+                If outletStream.outputConnected Then ' Downstream unit operation
+                    ans = VBUtils_class.ADMsgBox("Warning: Block is not last in line." & vbCr & "Simulation may become singular." & vbCr & "Continue with run?", MsgBoxStyle.YesNo)
                     If ans = MsgBoxResult.No Then
                         lblrunstat.Text = ""
                         GoTo cmdinitial_Reset
@@ -283,28 +283,28 @@ Partial Public Class Pipeconf
                 'Set inlet pressure spec at control volume .....
                 blk = ControlContext
                 i = 0
-                vObj = False
+                bSourceFound = False
                 ' Walk downstream to the flowsheet outlet stream, at most 100 steps. Its pressure
                 ' is the one freed below.
                 Do
-                    If flaga Then
-                        blks = pblk.Streams
+                    If bExternalFlowsheet Then
+                        streams = parentBlock.Streams
                     Else
-                        blks = ControlContext.ActiveDocument.Flowsheet.Streams
+                        streams = ControlContext.ActiveDocument.Flowsheet.Streams
                     End If
-                    For Each Obj In blks                          'Get downstream stream to the pipe ...
-                        If Obj.inputconnected <> 0 Then
-                            If blk.Name = Obj.InputblockPort.Parent.Name Then
+                    For Each stream In streams                          'Get downstream stream to the pipe ...
+                        If stream.inputconnected <> 0 Then
+                            If blk.Name = stream.InputblockPort.Parent.Name Then
                                 Exit For
                             End If
                         End If
                     Next
-                    If Obj.outputConnected = 0 Then
+                    If stream.outputConnected = 0 Then
                         '       .... leave loop
-                        iblk = Obj
+                        flowsheetOutlet = stream
                         Exit Do
                     Else
-                        blk = Obj.OutputblockPort.Parent
+                        blk = stream.OutputblockPort.Parent
                     End If
                     ' A stream object in the middle of the chain means the outlet is not reachable
                     ' in this hierarchy.
@@ -324,26 +324,26 @@ Partial Public Class Pipeconf
                 ' Choose which inlet variable to fix. A feed stream fixes its flow in its
                 ' FlowBasis. A stream from a holdup or separator block fixes F, and any other
                 ' source fixes pressure. A FlowBasis outside the four cases leaves upspec Nothing.
-                If [Cobj].inputconnected = 0 Then
-                    Select Case LCase([Cobj].FlowBasis.value)
+                If inletStream.inputconnected = 0 Then
+                    Select Case LCase(inletStream.FlowBasis.value)
                         Case "mass"
-                            upspec = [Cobj].FmR
+                            upspec = inletStream.FmR
                         Case "mole"
-                            upspec = [Cobj].fr
+                            upspec = inletStream.fr
                         Case "volume"
-                            upspec = [Cobj].FvR
+                            upspec = inletStream.FvR
                         Case "stdvol"
-                            upspec = [Cobj].FvlstdR
+                            upspec = inletStream.FvlstdR
                     End Select
                 Else
-                    Select Case LCase([Cobj].InputblockPort.Parent.TypeName)
+                    Select Case LCase(inletStream.InputblockPort.Parent.TypeName)
                         Case "rcstr", "rcstr2", "rcstr3", "flash2", "flash3", "mixer", "radfrac", "fsplit", "sep", "sep2", "petrofrac"
-                            upspec = [Cobj].F
+                            upspec = inletStream.F
                         Case Else
-                            upspec = [Cobj].p
+                            upspec = inletStream.p
                     End Select
                 End If
-                dnspec = iblk.p
+                dnspec = flowsheetOutlet.p
 
                 upspec.spec = "Fixed"
                 dnspec.spec = "Free"
