@@ -18,15 +18,14 @@ Partial Public Class Pipeconf
 	
 	Private Sub sstabconfigure_Click(ByRef PreviousTab As Short)
         ' Runs on every tab change and rebuilds the selected page from the model, so each page's
-        ' state depends only on the current model values and checkboxes. b caches the "Integrate"
-        ' test and is reused on the General, Heat and Viscosity pages.
-        Dim b As Boolean, o
-        b = ControlContext.pipmeth.value = "Integrate"
-        o = ControlContext.pipmeth.value
+        ' state depends only on the current model values and checkboxes. bIntegrate caches the
+        ' "Integrate" test and is reused on the General, Heat and Viscosity pages.
+        Dim bIntegrate As Boolean
+        bIntegrate = ControlContext.pipmeth.value = "Integrate"
         ' pipesub must be set here, before the page handling below, because the Sizing and
         ' Viscosity pages read units and values through it. An unknown method is reported and the
         ' pages are left as they are.
-        Select Case o
+        Select Case ControlContext.pipmeth.value
             Case "Integrate"
                 ' The Heat page (TabPage4) is shown only for "Integrate" and hidden for
                 ' "Const-dp-dl".
@@ -48,7 +47,7 @@ Partial Public Class Pipeconf
                 Call Utils.GrayOut(frmSolutionMethods, False)
                 Call Utils.GrayOut(lblfrictyp, False)
                 Call Utils.GrayOut(cbofrictyp, False)
-                If b Then 'isothermal pipe, these gray out when not integrate/isothermal
+                If bIntegrate Then 'isothermal pipe, these gray out when not integrate/isothermal
                     Call Utils.GrayOut(Lblmomtype, False)
                     Call Utils.GrayOut(cbomomtype, False)
                     ' The momentum calculation inputs are enabled only when the valid-phases text
@@ -156,7 +155,7 @@ Partial Public Class Pipeconf
                 If ControlContext.htopt.value = "Thermal" Or ControlContext.htopt.value = "Adiabatic" Then
                     ChkAmbQ.Visible = True
                     chkHeatFlux.Visible = True
-                    If b Then
+                    If bIntegrate Then
                         chkEHT.Visible = True
                     Else
                         chkEHT.Visible = False
@@ -349,9 +348,9 @@ Partial Public Class Pipeconf
                 ' temperature profile" with Integrate shows grdQr and hides txtQr and cboQruom.
                 lblQr.Visible = ControlContext.htopt.value = "Constant temperature" Or _
                     ControlContext.htopt.value = "Linear temperature profile"
-                cboQruom.Visible = lblQr.Visible And Not b
-                txtQr.Visible = cboQruom.Visible And Not b
-                grdQr.Visible = lblQr.Visible And b
+                cboQruom.Visible = lblQr.Visible And Not bIntegrate
+                txtQr.Visible = cboQruom.Visible And Not bIntegrate
+                grdQr.Visible = lblQr.Visible And bIntegrate
                 ' The grid is reinitialised each time the Heat page is selected while it is
                 ' visible.
                 If grdQr.Visible Then Call init_grdQr()
@@ -374,7 +373,7 @@ Partial Public Class Pipeconf
                 End If
 
                 ' The viscosity frames and checkboxes are enabled only for Integrate.
-                If b Then
+                If bIntegrate Then
                     Call Utils.GrayOut(frmviscosity, False)
                     Call Utils.GrayOut(frmviscv, False)
                     Call Utils.GrayOut(chkLiqVisc, False)

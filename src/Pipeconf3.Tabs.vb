@@ -19,7 +19,7 @@ Partial Public Class Pipeconf3
 
         ' Many method-dependent inputs are opened only when this is True, which is only for the
         ' "Integrate" method.
-        Dim dopack As Boolean = (ControlContext.pipmeth.value = "Integrate")
+        Dim bIntegrate As Boolean = (ControlContext.pipmeth.value = "Integrate")
 
         ' This must run before the tab switch. Tabs 1 and 4 read pipesub to get unit lists and
         ' values, so it has to point at the record for the current method first.
@@ -43,7 +43,7 @@ Partial Public Class Pipeconf3
         Select Case Utils.MyTab.SelectedIndex
             Case 0
                 Utils.GrayOut(Me.frmSolutionMethods, False)
-                If dopack Then
+                If bIntegrate Then
                     Utils.GrayOut(Lblmomtype, False)
                     Utils.GrayOut(cbomomtype, False)
                     Utils.GrayOut(lblDiscMeth, False)
@@ -172,7 +172,7 @@ Partial Public Class Pipeconf3
                     Or ControlContext.HeatOpt.value = "Adiabatic" Then
                     ChkAmbQ.Visible = True
                     Me.chkHeatFlux.Visible = True
-                    If dopack Then
+                    If bIntegrate Then
                         Me.chkEHT.Visible = True
                     Else
                         Me.chkEHT.Visible = False
@@ -367,7 +367,7 @@ Partial Public Class Pipeconf3
                     cboVapViscUOM.Items.Clear()
                 End If
                 ' The viscosity frames and their check boxes are editable only for "Integrate".
-                If dopack Then
+                If bIntegrate Then
                     Utils.GrayOut(frmviscosity, False)
                     Utils.GrayOut(frmviscv, False)
                     Utils.GrayOut(chkLiqVisc, False)
@@ -379,7 +379,7 @@ Partial Public Class Pipeconf3
                     Utils.GrayOut(chkVapVisc, True)
                 End If
                 ' The coefficient and vapour viscosity fields follow their check boxes' Checked
-                ' state alone. dopack is not consulted here.
+                ' state alone. bIntegrate is not consulted here.
                 If chkLiqVisc.Checked Then
                     Utils.GrayOut(Me.txtVisA, False)
                     Utils.GrayOut(Me.LblA, False)
