@@ -30,7 +30,7 @@ Partial Public Class Pipeconf
 	''' written back.
 	''' </summary>
 	Private Sub cboangleuom_Click() Handles cboangleuom.SelectedIndexChanged
-		txtangle.Text = VBUtils_class.FormatAsString(ControlContext.angle.value(DirectCast(cboangleuom, ComboBox).Text), Utils.numform)
+		txtangle.Text = VBUtils_class.FormatAsString(ControlContext.angle.value(cboangleuom.Text), Utils.numform)
 	End Sub
 	Private Sub cbocomponentlist_Click() Handles cboComponentList.SelectedIndexChanged
 		ControlContext.ComponentList.value = cboComponentList.Text
@@ -42,11 +42,11 @@ Partial Public Class Pipeconf
 			e.Handled = True
 			Return
 		End If
-		' Esc (27) puts the model's current count back in the box. Enter (13) writes the typed
-		' text to the model.
-		If e.KeyChar = Chr(27) Then
+		' Esc puts the model's current count back in the box. Enter writes the typed text to the
+		' model.
+		If e.KeyChar = ChrW(Keys.Escape) Then
 			cbobtee.Text = CStr(ControlContext.brchteeno.value)
-		ElseIf e.KeyChar = Chr(13) Then
+		ElseIf e.KeyChar = ChrW(Keys.Enter) Then
 			' CShort rounds a fraction to the nearest even whole number. It raises an exception on
 			' text that is not a number or lies outside -32768..32767.
 			ControlContext.brchteeno.value = CShort(cbobtee.Text)
@@ -59,16 +59,16 @@ Partial Public Class Pipeconf
 	End Sub
 	Private Sub cboQruom_Click() Handles cboQruom.SelectedIndexChanged
 		' Qr is read from pipesub rather than ControlContext.
-		txtQr.Text = VBUtils_class.FormatAsString(pipesub.Qr.value(DirectCast(cboQruom, ComboBox).Text), Utils.numform)
+		txtQr.Text = VBUtils_class.FormatAsString(pipesub.Qr.value(cboQruom.Text), Utils.numform)
 	End Sub
 	Private Sub cbostee_KeyPress(ByVal eventSender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbostee.KeyPress
 		If Regex.IsMatch(e.KeyChar, "[^\u0000-\u007F]") = True Then
 			e.Handled = True
 			Return
 		End If
-		If e.KeyChar = Chr(27) Then
+		If e.KeyChar = ChrW(Keys.Escape) Then
 			cbostee.Text = CStr(ControlContext.strteeno.value)
-		ElseIf e.KeyChar = Chr(13) Then
+		ElseIf e.KeyChar = ChrW(Keys.Enter) Then
 			ControlContext.strteeno.value = CShort(cbostee.Text)
 		End If
 	End Sub
@@ -80,9 +80,9 @@ Partial Public Class Pipeconf
 			e.Handled = True
 			Return
 		End If
-		If e.KeyChar = Chr(27) Then
+		If e.KeyChar = ChrW(Keys.Escape) Then
 			cbobvalve.Text = CStr(ControlContext.butvalno.value)
-		ElseIf e.KeyChar = Chr(13) Then
+		ElseIf e.KeyChar = ChrW(Keys.Enter) Then
 			ControlContext.butvalno.value = CShort(cbobvalve.Text)
 		End If
 	End Sub
@@ -94,9 +94,9 @@ Partial Public Class Pipeconf
 			e.Handled = True
 			Return
 		End If
-		If e.KeyChar = Chr(27) Then
+		If e.KeyChar = ChrW(Keys.Escape) Then
 			cboelbow.Text = CStr(ControlContext.elbowno.value)
-		ElseIf e.KeyChar = Chr(13) Then
+		ElseIf e.KeyChar = ChrW(Keys.Enter) Then
 			ControlContext.elbowno.value = CShort(cboelbow.Text)
 		End If
 	End Sub
@@ -108,9 +108,9 @@ Partial Public Class Pipeconf
 			e.Handled = True
 			Return
 		End If
-		If e.KeyChar = Chr(27) Then
+		If e.KeyChar = ChrW(Keys.Escape) Then
 			cbogvalve.Text = CStr(ControlContext.gatvalno.value)
-		ElseIf e.KeyChar = Chr(13) Then
+		ElseIf e.KeyChar = ChrW(Keys.Enter) Then
 			ControlContext.gatvalno.value = CShort(cbogvalve.Text)
 		End If
 	End Sub
@@ -187,15 +187,13 @@ Partial Public Class Pipeconf
 		Init_Form()
 	End Sub
 	Private Sub lblrunstat_Click()
-		' Update_values is passed True.
-		Dim Inew As Boolean = True
-		Update_values(Inew)
+		Update_values(True)
 	End Sub
 	Private Sub cbodiamoutuom_Click() Handles cbodiamoutuom.SelectedIndexChanged
-		txtdiamout.Text = VBUtils_class.FormatAsString(ControlContext.diam_out.value(DirectCast(cbodiamoutuom, ComboBox).Text), Utils.numform)
+		txtdiamout.Text = VBUtils_class.FormatAsString(ControlContext.diam_out.value(cbodiamoutuom.Text), Utils.numform)
 	End Sub
 	Private Sub cbodiamuom_Click() Handles cbodiamuom.SelectedIndexChanged
-		txtDiam.Text = VBUtils_class.FormatAsString(ControlContext.diam.value(DirectCast(cbodiamuom, ComboBox).Text), Utils.numform)
+		txtDiam.Text = VBUtils_class.FormatAsString(ControlContext.diam.value(cbodiamuom.Text), Utils.numform)
 	End Sub
 
 	''' <summary>
@@ -215,7 +213,7 @@ Partial Public Class Pipeconf
 		sstabconfigure_Click(0)
 	End Sub
 	Private Sub cbolengthuom_Click() Handles cbolengthuom.SelectedIndexChanged
-		txtLength.Text = VBUtils_class.FormatAsString(ControlContext.l.value(DirectCast(cbolengthuom, ComboBox).Text), Utils.numform)
+		txtLength.Text = VBUtils_class.FormatAsString(ControlContext.l.value(cbolengthuom.Text), Utils.numform)
 	End Sub
 	Private Sub cbomomcalc_Click() Handles cbomomcalc.SelectedIndexChanged
 		ControlContext.momcalc.value = cbomomcalc.Text

@@ -56,14 +56,14 @@ Public Class VBUtils_class
     ''' </summary>
     Public Sub Numbox_key(ByVal box As TextBox, ByVal variable As Object, ByVal e As KeyPressEventArgs, ByVal units As String)
         Select Case e.KeyChar
-            Case ChrW(13)
+            Case ChrW(Keys.Enter)
                 Numbox_CheckandSet(box, variable, units)
                 e.Handled = True
-            Case ChrW(27)
+            Case ChrW(Keys.Escape)
                 box.Text = FormatAsString(variable.value(units), numform)
                 Editing = False
                 e.Handled = True
-            Case ChrW(8), "0"c To "9"c, "."c, "-"c, "+"c, "e"c, "E"c
+            Case ChrW(Keys.Back), "0"c To "9"c, "."c, "-"c, "+"c, "e"c, "E"c
                 Editing = True
             Case Else
                 e.Handled = True
