@@ -14,17 +14,14 @@ Partial Public Class Pipeconf
 
     Sub init_grdQr()
         Dim i As Integer
-        Dim uds As UltraDataSource = ultraDataSourcegrdQr
 
         i = ControlContext.NPTS.value
 
-        uds.Reset()
-        uds.Band.Columns.Add("N", GetType(String))
-        uds.Band.Columns.Add("Duty", GetType(String))
+        ultraDataSourcegrdQr.Reset()
+        ultraDataSourcegrdQr.Band.Columns.Add("N", GetType(String))
+        ultraDataSourcegrdQr.Band.Columns.Add("Duty", GetType(String))
         ' One header row for the unit plus one row per pipe point, e.g. NPTS = 10 gives 11 rows.
-        uds.Rows.SetCount(i + 1)
-
-        uds = Nothing
+        ultraDataSourcegrdQr.Rows.SetCount(i + 1)
 
         With grdQr
             ' The data source is cleared and set again so the grid picks up the new columns after
@@ -146,7 +143,7 @@ Partial Public Class Pipeconf
         list.Add(_sstabconfigure_TabPage3)
         list.Add(_sstabconfigure_TabPage4)
         For Each ptemp As TabPage In list
-            If ptemp.Name.ToString().Equals(pageName.Trim()) Then
+            If ptemp.Name.Equals(pageName.Trim()) Then
                 ' An index past the end appends the page instead of throwing.
                 If index > tab.TabPages.Count Then
                     tab.TabPages.Insert(tab.TabPages.Count, ptemp)

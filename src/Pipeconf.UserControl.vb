@@ -71,11 +71,7 @@ Partial Public Class Pipeconf
 
         ' Show can run many times, but the window caption is set only once per control instance.
         If blSized = False Then
-            Dim s As String
-            Dim result As Integer
-            result = Utils.GetOCXWhWnd(CInt(Handle))
-            s = "Pipe Configure : " + ControlContext.name
-            SetWindowText(result, s)
+            SetWindowText(Utils.GetOCXWhWnd(CInt(Handle)), "Pipe Configure : " + ControlContext.name)
             blSized = True
         End If
 

@@ -64,9 +64,9 @@ Partial Public Class Pipeconf3
         Else
             ' Escape discards the typed text and restores the count stored in the model. Enter
             ' commits the typed text.
-            If eventArgs.KeyChar = Chr(27) Then
+            If eventArgs.KeyChar = ChrW(Keys.Escape) Then
                 cbobtee.Text = CStr(ControlContext.brchteeno.value)
-            ElseIf eventArgs.KeyChar = Chr(13) Then
+            ElseIf eventArgs.KeyChar = ChrW(Keys.Enter) Then
                 ' CShort raises an exception if the text is not a whole number within the Short
                 ' range (-32768 to 32767).
                 ControlContext.brchteeno.value = CShort(cbobtee.Text)
@@ -96,14 +96,12 @@ Partial Public Class Pipeconf3
     ''' accepted, while 10 leave 2 and are refused.
     ''' </summary>
     Private Sub ChangeDiscMeth()
-        Dim ntpt As Short
-        Dim retme As Short
+        Dim npts As Short
 
         If cboDiscMeth.Text = "UBFD4" Then
-            ntpt = CShort(ControlContext.NPTS.value)
-            retme = CShort(ntpt Mod 4)
+            npts = CShort(ControlContext.NPTS.value)
 
-            If retme <> 0 Then
+            If npts Mod 4 <> 0 Then
 
                 ' On refusal the model keeps its method, and the combo is reset to the model's
                 ' current value so the display matches the model.
@@ -122,9 +120,9 @@ Partial Public Class Pipeconf3
         If Regex.IsMatch(CStr(eventArgs.KeyChar), "[^\u0000-\u007F]") Then
             eventArgs.Handled = True
         Else
-            If eventArgs.KeyChar = Chr(27) Then
+            If eventArgs.KeyChar = ChrW(Keys.Escape) Then
                 cbostee.Text = CStr(ControlContext.strteeno.value)
-            ElseIf eventArgs.KeyChar = Chr(13) Then
+            ElseIf eventArgs.KeyChar = ChrW(Keys.Enter) Then
                 ControlContext.strteeno.value = CShort(cbostee.Text)
             End If
         End If
@@ -139,9 +137,9 @@ Partial Public Class Pipeconf3
         If Regex.IsMatch(CStr(eventArgs.KeyChar), "[^\u0000-\u007F]") Then
             eventArgs.Handled = True
         Else
-            If eventArgs.KeyChar = Chr(27) Then
+            If eventArgs.KeyChar = ChrW(Keys.Escape) Then
                 cbobvalve.Text = CStr(ControlContext.butvalno.value)
-            ElseIf eventArgs.KeyChar = Chr(13) Then
+            ElseIf eventArgs.KeyChar = ChrW(Keys.Enter) Then
                 ControlContext.butvalno.value = CShort(cbobvalve.Text)
             End If
         End If
@@ -153,9 +151,9 @@ Partial Public Class Pipeconf3
         If Regex.IsMatch(CStr(eventArgs.KeyChar), "[^\u0000-\u007F]") Then
             eventArgs.Handled = True
         Else
-            If eventArgs.KeyChar = Chr(27) Then
+            If eventArgs.KeyChar = ChrW(Keys.Escape) Then
                 cboelbow.Text = CStr(ControlContext.elbowno.value)
-            ElseIf eventArgs.KeyChar = Chr(13) Then
+            ElseIf eventArgs.KeyChar = ChrW(Keys.Enter) Then
                 ControlContext.elbowno.value = CShort(cboelbow.Text)
             End If
         End If
@@ -167,9 +165,9 @@ Partial Public Class Pipeconf3
         If Regex.IsMatch(CStr(eventArgs.KeyChar), "[^\u0000-\u007F]") Then
             eventArgs.Handled = True
         Else
-            If eventArgs.KeyChar = Chr(27) Then
+            If eventArgs.KeyChar = ChrW(Keys.Escape) Then
                 cbogvalve.Text = CStr(ControlContext.gatvalno.value)
-            ElseIf eventArgs.KeyChar = Chr(13) Then
+            ElseIf eventArgs.KeyChar = ChrW(Keys.Enter) Then
                 ControlContext.gatvalno.value = CShort(cbogvalve.Text)
             End If
         End If

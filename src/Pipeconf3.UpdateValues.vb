@@ -206,20 +206,20 @@ Partial Class Pipeconf3
                 Exit Sub
             End If
         Next
-        Dim TabPages As New Collections.Generic.List(Of TabPage)
-        TabPages.Add(_sstabconfigure_TabPage0)
-        TabPages.Add(_sstabconfigure_TabPage1)
-        TabPages.Add(_sstabconfigure_TabPage2)
-        TabPages.Add(_sstabconfigure_TabPage3)
-        TabPages.Add(_sstabconfigure_TabPage4)
+        Dim list As New Collections.Generic.List(Of TabPage)
+        list.Add(_sstabconfigure_TabPage0)
+        list.Add(_sstabconfigure_TabPage1)
+        list.Add(_sstabconfigure_TabPage2)
+        list.Add(_sstabconfigure_TabPage3)
+        list.Add(_sstabconfigure_TabPage4)
 
-        For Each TabPage As TabPage In TabPages
-            If TabPage.Name.ToString.Equals(pageName.Trim) Then
+        For Each page As TabPage In list
+            If page.Name.Equals(pageName.Trim) Then
                 ' An index equal to Count appends; a larger one is clamped to the end.
                 If index <= tab.TabPages.Count Then
-                    tab.TabPages.Insert(index, TabPage)
+                    tab.TabPages.Insert(index, page)
                 Else
-                    tab.TabPages.Insert(tab.TabPages.Count, TabPage)
+                    tab.TabPages.Insert(tab.TabPages.Count, page)
                 End If
                 Exit For
             End If

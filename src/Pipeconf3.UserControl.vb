@@ -112,8 +112,6 @@ Partial Public Class Pipeconf3
 	End Sub
 
     Protected Overrides Sub UserControl_Show()
-        Dim Hold As Integer
-
         ' Show returns before creating Utils when there is no context or it has no path, so the
         ' field handlers depend on an earlier Show having got past these checks.
         If ControlContext Is Nothing Then
@@ -129,8 +127,7 @@ Partial Public Class Pipeconf3
         ' blSized makes the window title get set only on the first Show of this control instance,
         ' not on every later Show.
         If Not blSized Then
-            Hold = Utils.GetOCXWhWnd(CInt(MyBase.Handle))
-            SetWindowText(Hold, "Pipe Configure : " + ControlContext.name)
+            SetWindowText(Utils.GetOCXWhWnd(CInt(MyBase.Handle)), "Pipe Configure : " + ControlContext.name)
             blSized = True
         End If
 
