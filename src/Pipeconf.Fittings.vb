@@ -1,4 +1,4 @@
-Imports Reflection
+Imports System.Reflection
 Imports ModelServer
 Imports DynamicsShared.CommonForm
 
