@@ -158,7 +158,7 @@ Imports Infragistics.Win.UltraWinDataSource
                 If UpdateFlag Then
                     Bind_Slip()
                 Else
-                    inintSlip()
+                    initSlip()
                 End If
             End If
 
@@ -170,9 +170,9 @@ Imports Infragistics.Win.UltraWinDataSource
                 Bind_Properties()
                 Bind_Velocity()
             Else
-                inintGeneral()
-                inintVelocity()
-                inintProperties()
+                initGeneral()
+                initVelocity()
+                initProperties()
             End If
             ' Set only after the Integrate branch has built the grids. A run that starts under
             ' another method still gets a full build when it switches to Integrate.
@@ -197,7 +197,7 @@ Imports Infragistics.Win.UltraWinDataSource
     Private Sub UltraGrid_General_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid_General.InitializeLayout
         DynamicsShared.VBUtils_class.Set_GridCopy_Layout(e.Layout)
     End Sub
-    Sub inintGeneral()
+    Sub initGeneral()
         With ultraDataSource_General
             .Reset()
             .Band.Columns.Add("Variables", GetType(String))
@@ -315,8 +315,7 @@ Imports Infragistics.Win.UltraWinDataSource
             .Rows(0).Cells(5).Appearance.TextHAlign = Infragistics.Win.HAlign.Center
 
             ' Row 0 gets the Control back colour across every column, Variables included.
-            Dim first As Integer = .DisplayLayout.Bands(0).Columns.Count - 1
-            For i = 0 To first
+            For i = 0 To .DisplayLayout.Bands(0).Columns.Count - 1
                 .Rows(0).Cells(i).Appearance.BackColor = System.Drawing.SystemColors.Control
             Next i
         End With
@@ -371,7 +370,7 @@ Imports Infragistics.Win.UltraWinDataSource
     Private Sub UltraGrid_Velocity_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid_Velocity.InitializeLayout
         DynamicsShared.VBUtils_class.Set_GridCopy_Layout(e.Layout)
     End Sub
-    Sub inintVelocity()
+    Sub initVelocity()
         ' This reduces to homo OrElse liqonly OrElse vaponly. A homogeneous, liquid-only or
         ' vapor-only pipe gets one Velocity column; otherwise there are separate liquid and vapor
         ' columns.
@@ -471,8 +470,7 @@ Imports Infragistics.Win.UltraWinDataSource
             ' Pinning row 0 keeps the unit pickers in view while the point rows scroll.
             .Rows.FixedRows.Add(.Rows(0))
             .Rows(0).Fixed = True
-            Dim first As Integer = .DisplayLayout.Bands(0).Columns.Count - 1
-            For i = 0 To first
+            For i = 0 To .DisplayLayout.Bands(0).Columns.Count - 1
                 .Rows(0).Cells(i).Appearance.BackColor = System.Drawing.SystemColors.Control
             Next i
         End With
@@ -517,9 +515,7 @@ Imports Infragistics.Win.UltraWinDataSource
         DynamicsShared.VBUtils_class.Set_GridCopy_Layout(e.Layout)
     End Sub
 
-    Sub inintProperties()
-
-        Dim blsinglephase As Boolean = True
+    Sub initProperties()
 
         ' Column order is Variables and Mixed Density, then Liquid and Vapor Density only when
         ' two-phase, then Liquid Viscosity and Surface Tension unless vapor-only. That gives 6
@@ -664,8 +660,7 @@ Imports Infragistics.Win.UltraWinDataSource
             .Rows.FixedRows.Add(.Rows(0))
             .Rows(0).Fixed = True
             Dim j As Int32
-            Dim first As Integer = .DisplayLayout.Bands(0).Columns.Count - 1
-            For j = 0 To first
+            For j = 0 To .DisplayLayout.Bands(0).Columns.Count - 1
                 .Rows(0).Cells(j).Appearance.BackColor = System.Drawing.SystemColors.Control
             Next j
         End With
@@ -675,12 +670,10 @@ Imports Infragistics.Win.UltraWinDataSource
 
     Private Sub Bind_Properties()
         With UltraGrid_Properties
-            Dim blsinglephase As Boolean = Not (homo = False AndAlso liqonly = False) OrElse vaponly = True
-
             Dim j As Integer
             For j = 1 To iNumPoints - 1
                 ' Restarts at column 1 for every row. The increments below must mirror
-                ' inintProperties column for column.
+                ' initProperties column for column.
                 Dim index As Int32 = 1
                 .Rows(j).Cells(index).Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Default
                 .Rows(j).Cells(index).Value = DynamicsShared.VBUtils_class.FormatAsString(ControlContext.pint(1).rhom_(j - 1).value(.Rows(0).Cells(index).Text), "#0.0000")
@@ -732,8 +725,7 @@ Imports Infragistics.Win.UltraWinDataSource
         DynamicsShared.VBUtils_class.Set_GridCopy_Layout(e.Layout)
     End Sub
 
-    Sub inintSlip()
-        Dim blsinglephase As Boolean = True
+    Sub initSlip()
 
         With ultraDataSource_Slip
             .Reset()
@@ -820,8 +812,7 @@ Imports Infragistics.Win.UltraWinDataSource
             .Rows(0).Fixed = True
             Dim j As Integer
 
-            Dim first As Integer = .DisplayLayout.Bands(0).Columns.Count - 1
-            For j = 0 To first
+            For j = 0 To .DisplayLayout.Bands(0).Columns.Count - 1
                 .Rows(0).Cells(j).Appearance.BackColor = System.Drawing.SystemColors.Control
             Next j
         End With
@@ -830,8 +821,6 @@ Imports Infragistics.Win.UltraWinDataSource
     End Sub
     Private Sub Bind_Slip()
         With UltraGrid_Slip
-            Dim blsinglephase As Boolean = Not (homo = False AndAlso liqonly = False) OrElse vaponly = True
-
             Dim j As Integer
             For j = 1 To iNumPoints - 1
 
@@ -861,24 +850,23 @@ Imports Infragistics.Win.UltraWinDataSource
 #End Region
 
     ''' <summary>
-    ''' Despite its name this runs on CellChange. Data cells and column 0 are disabled, so the
-    ''' change comes from a row-0 cell, and the whole grid is reread in the newly picked unit. The
-    ''' Bind routines read the cell's Text, not its Value, so the pick takes effect while the cell
-    ''' is still in edit mode.
+    ''' Data cells and column 0 are disabled, so the change comes from a row-0 cell, and the whole
+    ''' grid is reread in the newly picked unit. The Bind routines read the cell's Text, not its
+    ''' Value, so the pick takes effect while the cell is still in edit mode.
     ''' </summary>
-    Private Sub UltraGrid_General_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_General.CellChange
+    Private Sub UltraGrid_General_CellChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_General.CellChange
         Bind_General()
     End Sub
 
-    Private Sub UltraGrid_Velocity_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Velocity.CellChange
+    Private Sub UltraGrid_Velocity_CellChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Velocity.CellChange
         Bind_Velocity()
     End Sub
 
-    Private Sub UltraGrid_Properties_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Properties.CellChange
+    Private Sub UltraGrid_Properties_CellChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Properties.CellChange
         Bind_Properties()
     End Sub
 
-    Private Sub UltraGrid_Slip_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Slip.CellChange
+    Private Sub UltraGrid_Slip_CellChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Slip.CellChange
         Bind_Slip()
     End Sub
     Private Sub HideTab(ByVal tab As TabControl, ByVal pageName As String)
@@ -906,7 +894,7 @@ Imports Infragistics.Win.UltraWinDataSource
         tabpage_list.Add(Me._tabPipRes_TabPage2)
         tabpage_list.Add(Me._tabPipRes_TabPage3)
         For Each pag As TabPage In tabpage_list
-            If pag.Name.ToString().Equals(pageName.Trim()) Then
+            If pag.Name.Equals(pageName.Trim()) Then
                 ' Insert accepts an index equal to Count as an append, and a larger index is
                 ' clamped to the end. With Slip hidden there are 3 pages, so index 2 puts Slip
                 ' back before Properties.
@@ -969,7 +957,6 @@ Imports Infragistics.Win.UltraWinDataSource
                 Next j
             End With
         Catch ex As Exception
-            Dim tmpstr As String = ex.Message + vbCrLf + ex.Source + vbCrLf + ex.StackTrace
         End Try
     End Sub
 

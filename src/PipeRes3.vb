@@ -88,9 +88,9 @@ Public Class PipeRes3
             ' values through it.
             cpipe = ControlContext.pint(1)
             homo = ControlContext.flowtyp.value.Equals("Homogeneous")
-            inintGeneral()
-            inintVelocity()
-            inintProperties()
+            initGeneral()
+            initVelocity()
+            initProperties()
         Else
             ' TabMain was added to Controls before RichTextBox1, so it sits on top of the message;
             ' hiding it reveals the text about the Integrate method. The grids are not rebuilt in
@@ -104,15 +104,13 @@ Public Class PipeRes3
     Private Sub UltraGrid_General_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid_General.InitializeLayout
         VBUtils_class.Set_GridCopy_Layout(e.Layout)
     End Sub
-    ' Table 1.01
     Dim ultraDataSource_General As UltraDataSource = New UltraDataSource
    
     ''' <summary>
     ''' Column indices 0 to 5 used below follow the Add order here.
     ''' </summary>
-    Sub inintGeneral()
-        Dim ultraDataSource_General_Reset As UltraDataSource = ultraDataSource_General
-        With ultraDataSource_General_Reset
+    Sub initGeneral()
+        With ultraDataSource_General
             .Reset()
             .Band.Columns.Add("Variables", GetType(String))
             .Band.Columns.Add("Pressure", GetType(String))
@@ -249,18 +247,16 @@ Public Class PipeRes3
 #End Region
 
 #Region "velocty results"
-    ' Table 1.02 
     Private Sub UltraGrid_Velocity_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid_Velocity.InitializeLayout
         VBUtils_class.Set_GridCopy_Layout(e.Layout)
     End Sub
     Dim ultraDataSource_Velocity As UltraDataSource = New UltraDataSource
-    Sub inintVelocity()
+    Sub initVelocity()
         ' Single-phase or homogeneous flow gets one velocity column; otherwise there are liquid,
         ' vapour and slip columns. Bind_Velocity recomputes this from the same fields, and the two
         ' must agree or the bind writes to columns that do not exist.
         Dim nonslip As Boolean = homo OrElse liqonly OrElse vaponly
-        Dim ultraDataSource_Velocity_SR As UltraDataSource = ultraDataSource_Velocity
-        With ultraDataSource_Velocity_SR
+        With ultraDataSource_Velocity
             .Reset()
             .Band.Columns.Add("Variables", GetType(String))
             If (nonslip = True) Then
@@ -392,10 +388,8 @@ Public Class PipeRes3
         VBUtils_class.Set_GridCopy_Layout(e.Layout)
     End Sub
     Dim ultraDataSource_Properties As New UltraDataSource
-    Sub inintProperties()
-        Dim nonslip As Boolean = True
-        Dim ultraDataSource_Properties_SR As UltraDataSource = ultraDataSource_Properties
-        With ultraDataSource_Properties_SR
+    Sub initProperties()
+        With ultraDataSource_Properties
             .Reset()
 
             .Band.Columns.Add("Variables", GetType(String))
@@ -522,11 +516,10 @@ Public Class PipeRes3
     End Sub
     Private Sub Bind_Properties()
         With UltraGrid_Properties
-            Dim nonslip As Boolean = homo OrElse liqonly OrElse vaponly
             Dim i As Int32
             For i = 1 To iNumPoints - 1
                 ' Reset for each row; the column walk repeats the conditions used in
-                ' inintProperties.
+                ' initProperties.
                 Dim ncount As Integer = 1
                 .Rows(i).Cells(ncount).Style = ColumnStyle.Default
                 .Rows(i).Cells(ncount).Value = VBUtils_class.FormatAsString(ControlContext.pint(1).rhom(i - 1).value(.Rows(0).Cells(ncount).Text), "#0.0000")
@@ -564,16 +557,16 @@ Public Class PipeRes3
 
 #Region "Other Functions"
     ''' <summary>
-    ''' Handles CellChange despite the name. A change in an editable cell, which here means a unit
-    ''' in row 0, rebinds the grid at once instead of waiting for the timer.
+    ''' A change in an editable cell, which here means a unit in row 0, rebinds the grid at once
+    ''' instead of waiting for the timer.
     ''' </summary>
-    Private Sub UltraGrid_General_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_General.CellChange
+    Private Sub UltraGrid_General_CellChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_General.CellChange
         Bind_General()
     End Sub
-    Private Sub UltraGrid_Velocity_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Velocity.CellChange
+    Private Sub UltraGrid_Velocity_CellChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Velocity.CellChange
         Bind_Velocity()
     End Sub
-    Private Sub UltraGrid_Properties_AfterExitEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Properties.CellChange
+    Private Sub UltraGrid_Properties_CellChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Properties.CellChange
         Bind_Properties()
     End Sub
 
