@@ -575,9 +575,9 @@ Public Class PipeRes3
     ''' opened on.
     ''' </summary>
     Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
-        Dim obj As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
-        Dim cmenu As ContextMenuStrip = obj.Owner
-        Dim grid As UltraGrid = CType(cmenu.SourceControl, UltraGrid)
+        Dim clickedItem As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
+        Dim menu As ContextMenuStrip = clickedItem.Owner
+        Dim grid As UltraGrid = CType(menu.SourceControl, UltraGrid)
         VBUtils_class.Grid_CopyHander(grid)
     End Sub
     ''' <summary>
